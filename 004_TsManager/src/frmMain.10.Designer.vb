@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AddRemoveLanguagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem55 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecurityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MalwarebytesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TotalAVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PCProtectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AVGToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OfficeDesktopIconsCreationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem56 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProcessLoggerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DriveMapperToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserPasswordSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VmWareToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VSphereClientToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem59 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MalwareApplicationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MalewareBytesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrendMicroWFBSPortalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowsIconsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FixWindowsIconxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblLogOffIn_Seperator As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblLogOffIn_Label As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblLogOffIn_Text As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LogOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem57 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem58 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogOffInToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KeepOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StorageUsageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowsDisplayLanguageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartTsManagerAutomaticallyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TimerAutoStart As System.Windows.Forms.Timer
+    Friend WithEvents RemoveAutoStartTaskToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileZillaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateADesktopIconForProcExpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TurnONOrOffUnderlineAccessKeyShortcutsInMenusToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TurnONToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TurnOFFToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem60 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProcessManagerBySyvoLinToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem61 As Global.System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApplyCertToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NetGearToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmartControlCenterManagerToolStripMenuItem As Global.System.Windows.Forms.ToolStripMenuItem
+End Class

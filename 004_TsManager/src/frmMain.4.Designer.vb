@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblTime As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DisconnectUsersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogUserOFFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SendMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ShowRunningTasksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerRefresh As System.Windows.Forms.Timer
+    Friend WithEvents ListView2 As ListView
+    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
+    Friend WithEvents lblStatus As ToolStripStatusLabel
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents toolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents SelectAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EventViewerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ServerManagerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowColumnsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SelectNoneToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DeviceManagerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsToolsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents ControlPanelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsFirewallToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TaskSchedulerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents txtServer As ToolStripTextBox
+    Friend WithEvents ToolStripMenuComputer As ToolStripMenuItem
+    Friend WithEvents RefreshListToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripSeparator
+    Friend WithEvents UpdateProgramToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripSeparator
+    Friend WithEvents ServicesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ProgramsAndFeaturesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FirewallToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsFirewallToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents InternetPropertiesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RegionAndLanguageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MouseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PowerManagementToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ComputerPropertiesToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LockSessionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As ToolStripSeparator
+    Friend WithEvents RestartWindowsForceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As ToolStripSeparator
+    Friend WithEvents ExitProgramToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DisplayShutdownGUIToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LockAndCloseToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsUpdatesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel2 As ToolStripStatusLabel
+    Friend WithEvents lblListCount As ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem13 As ToolStripSeparator
+    Friend WithEvents DisableAutoRefreshToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents EnableAutoRefreshToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem6 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem22 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As ToolStripMenuItem
+    Friend WithEvents ActionCenterToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UserAccountControlToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AutorunsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AdvancedUserAccountsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NetTimeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MoveUserFoldersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As ToolStripMenuItem
+    Friend WithEvents ToolStripStatusLabel4 As ToolStripStatusLabel
+    Friend WithEvents lblWindowsVersion As ToolStripStatusLabel
+    Friend WithEvents ViewErrorLogToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As ToolStripSeparator
+    Friend WithEvents cboRefreshRate As ToolStripComboBox
+    Friend WithEvents ToolStripMenuItem24 As ToolStripSeparator
+    Friend WithEvents SystemConfigurationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As ToolStripSeparator
+    Friend WithEvents CreateRestorePointToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SystemRestoreToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SystemInformationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As ToolStripSeparator
+    Friend WithEvents OnScreenKeyboardToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BackupToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WindowsDefenderToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As ToolStripMenuItem
+End Class
