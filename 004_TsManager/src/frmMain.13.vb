@@ -4,36 +4,6 @@ Partial Public Class frmMain
     Friend WithEvents TicSupportToolStripMenuItem As ToolStripMenuItem
 
     ''' <summary>
-    ''' Members are numbered 0 to 11 in declaration order, from ProcessExplorer through MTUFix. A
-    ''' new member added at the end keeps the existing values unchanged.
-    ''' </summary>
-    Private Enum WhatToRun
-        ProcessExplorer
-        Pingguy
-        WinDirStat
-        WinIpConfig
-        IpScanner
-        HDTune
-        PortScanner
-        Printer_Ports
-        ClassicShell
-        Putty
-        UserSessions
-        MTUFix
-    End Enum
-
-    ''' <summary>
-    ''' Members are numbered 0 to 4 in declaration order, so Phone_Link is 0 and XboxAnything is 4.
-    ''' </summary>
-    Private Enum WhatToUnInstall_e
-        Phone_Link
-        People_e
-        Print3D
-        Ms3dViewer
-        XboxAnything
-    End Enum
-
-    ''' <summary>
     ''' Values are implicit and count from 0, so Session_e is 0 and MemoryUsed_e is 17. Inserting,
     ''' removing or reordering a member changes the number of every member after it.
     ''' </summary>

@@ -228,7 +228,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub WinIpConfigToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WinIpConfigToolStripMenuItem.Click
-        Dim oClass As Integer = WhatToRun.IpConfig
+        Dim oClass As Integer = WhatToRun.WinIpConfig
         Dim bUserLevel As Boolean = False
         RunMyEXE(oClass, bUserLevel)
     End Sub
@@ -283,13 +283,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AdvancedIPScannerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AdvancedIPScannerToolStripMenuItem.Click
-        Dim oClass As Integer = WhatToRun.AdvancedIpScanner
+        Dim oClass As Integer = WhatToRun.IpScanner
         Dim bUserLevel As Boolean = False
         RunMyEXE(oClass, bUserLevel)
     End Sub
 
     Private Sub AdvancedPortScannerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AdvancedPortScannerToolStripMenuItem.Click
-        Dim oClass As Integer = WhatToRun.Scanner
+        Dim oClass As Integer = WhatToRun.PortScanner
         Dim bUserLevel As Boolean = False
         RunMyEXE(oClass, bUserLevel)
     End Sub
@@ -392,7 +392,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub WinDirStatToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WinDirStatToolStripMenuItem.Click
-        Dim oClass As Integer = WhatToRun.WindDirStat
+        Dim oClass As Integer = WhatToRun.WinDirStat
         Dim bUserLevel As Boolean = False
         RunMyEXE(oClass, bUserLevel)
     End Sub
@@ -502,7 +502,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub PrinterPortsToolStripMenuItem_Click_2(sender As Object, e As EventArgs) Handles PrinterPortsToolStripMenuItem.Click
-        Dim oClass As Integer = WhatToRun.TcpPrinterPorts
+        Dim oClass As Integer = WhatToRun.Printer_Ports
         Dim bUserLevel As Boolean = False
         RunMyEXE(oClass, bUserLevel)
     End Sub

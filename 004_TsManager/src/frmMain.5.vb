@@ -59,7 +59,7 @@ Partial Public Class frmMain
         Handles ToolStripMenuItem35.Click
 
         Dim bNoReturn As Boolean = Nothing
-        RunMyEXE(WhatToRun.QUICK_TOOLS_ERR_LOG, bNoReturn)
+        RunMyEXE(WhatToRun.ProcessExplorer, bNoReturn)
 
     End Sub
 

@@ -361,6 +361,7 @@ Partial Class frmMain
         Me.DriveMapperToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.GRESXiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GRProcControlToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TicSupportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GRResetEvalToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MyRoboCopyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenHardwareMonitorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
