@@ -10,7 +10,7 @@ Partial Public Class frmMain
     ''' String fields start as Nothing. A VB comparison with "" is True for Nothing, but calling a
     ''' member such as Length on it throws NullReferenceException.
     ''' </summary>
-    Dim msTargetForDownloadUpdateFile As String
+    Dim msTargetForDownloadUpdateFile As String = gsTempFolder & "\TsManager_Install.exe"
     Private mbShowMemoryUsage As Boolean
 
     ''' <summary>
@@ -35,8 +35,8 @@ Partial Public Class frmMain
     ''' thread has to reach them through Invoke or BeginInvoke rather than touching them directly.
     ''' </summary>
     Private moThread As System.Threading.Thread
-    Dim msAutoStartName As String
-    Dim msUpdateScriptFile As String
+    Dim msAutoStartName As String = My.Application.Info.AssemblyName & "_AutoStart"
+    Dim msUpdateScriptFile As String = My.Application.Info.DirectoryPath & "\UShort.vbs"
     ''' <summary>
     ''' Starts at 0, so before the first assignment it reads the same as a returned result of 0.
     ''' </summary>
