@@ -39,7 +39,7 @@ Public Class frmActiveDirectoryUsers
                 txtResults.Text = sResult
                 FormatResultText()
                 txtResults.Visible = False
-                Dim ResultArray() As String = txtResults.Text.Split(vbCrLf)
+                Dim ResultArray() As String = txtResults.Text.Split({vbCrLf}, StringSplitOptions.None)
                 If ResultArray.Length > 0 Then
                     ListView1.Items.Clear()
                     For Each sLine In ResultArray
@@ -98,7 +98,7 @@ Public Class frmActiveDirectoryUsers
             ' Rebuilt from the ListView on each call, so copy and export match what is shown.
             msList = ""
             For i As Integer = 0 To ListView1.Items.Count - 1
-                msList &= ListView1.Items(i).SubItems(0).Text & "," & vbTab & ListView1.Items(i).SubItems(1).Text
+                msList &= ListView1.Items(i).SubItems(0).Text & "," & vbTab & ListView1.Items(i).SubItems(1).Text & vbCrLf
             Next
             BuildListOfUsersInTextFormat = True
         Catch ex As Exception

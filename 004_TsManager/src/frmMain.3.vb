@@ -415,6 +415,10 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub OpenWindowsUpdatesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenWindowsUpdatesToolStripMenuItem.Click
+        OpenWindowsUpdates()
+    End Sub
+
     Private Sub PowerShellToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Shell(gsSystemFolder & "\WindowsPowerShell\v1.0\powershell.exe", AppWinStyle.NormalFocus) 'start powershell
@@ -477,7 +481,7 @@ Partial Public Class frmMain
         RunMyProcess(gsSystemFolder & "\mmc.exe", "dsa.msc", False, "", True)
     End Sub
 
-    Private Sub ToolStripMenuItem22_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem22.Click
+    Private Sub ToolStripMenuItem22_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem22.Click, CreateLocalUserToolStripMenuItem.Click
         RunMyProcess(gsSystemFolder & "\mmc.exe", "lusrmgr.msc", False, "", True)
     End Sub
 
@@ -507,6 +511,10 @@ Partial Public Class frmMain
     Private Sub ViewErrorLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ViewErrorLogToolStripMenuItem.Click
         ' Opened through the file association for .txt, from the application's own folder.
         System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\ErrorLog.txt")
+    End Sub
+
+    Private Sub ShowBootLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ShowBootLogToolStripMenuItem.Click
+        MsgBox(msTime & vbCrLf & sMessage)
     End Sub
 
     Private Sub RunOrDownloadAnyDesk()

@@ -65,6 +65,10 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub FileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileToolStripMenuItem.Click
+
+    End Sub
+
     Private Sub cboRefreshRate_Click(sender As Object, e As EventArgs) Handles cboRefreshRate.Click
 
     End Sub
@@ -359,6 +363,14 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CCleanerToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub DefragglerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DefragglerToolStripMenuItem.Click
+        Try
+            RunMe("Defraggler", AppPathFromRegistry("Defraggler.exe", ""), "https://www.ccleaner.com/defraggler/download", False, False, False, True)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "DefragglerToolStripMenuItem_Click", ex.Message, Erl)
         End Try
     End Sub
 

@@ -101,6 +101,18 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub RenameComputerToolStripMenuItem_Click(ByVal sender As System.Object,
+        ByVal e As System.EventArgs) _
+        Handles RenameComputerToolStripMenuItem.Click, RemoveFromDomainToolStripMenuItem.Click
+
+        Try
+            RunMyProcess(gsSystemFolder & "\SystemPropertiesComputerName.exe", "", False, "", True)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "RenameComputerToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+
+    End Sub
+
     Private Sub DNSManagerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles DNSManagerToolStripMenuItem.Click
 
@@ -319,8 +331,14 @@ Partial Public Class frmMain
         EnableDisableWindowShaking()
     End Sub
 
-    Private Sub UpdateControlFormToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateControlFormToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles WindowsUpdatesToolStripMenuItem.Click
         frmWindowsUpdates.Show()
+    End Sub
+
+    Private Sub DisableWindowsUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles DisableWindowsUpdateToolStripMenuItem.Click
+        frmWindowsUpdateDisable.Show()
     End Sub
 
     Private Sub WinBoxMikrotikToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -387,6 +405,24 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "MailToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+
+    End Sub
+
+    Private Sub ScanPSTFixOutlookFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles ScanPSTFixOutlookFilesToolStripMenuItem.Click
+
+        Try
+            For Each sFolder As String In {"C:\Program Files (x86)\Microsoft Office\Root\Office16", "C:\Program Files\Microsoft Office\Root\Office16",
+                                           "C:\Program Files (x86)\Microsoft Office\Office16", "C:\Program Files\Microsoft Office\Office16"}
+                If File.Exists(sFolder & "\SCANPST.EXE") Then
+                    Process.Start(sFolder & "\SCANPST.EXE")
+                    Exit Sub
+                End If
+            Next
+            MsgBox("Could not find SCANPST.EXE")
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "ScanPSTFixOutlookFilesToolStripMenuItem_Click", ex.Message, Erl)
         End Try
 
     End Sub
@@ -468,6 +504,16 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub EnableBHODisableiExplorer_Click(sender As Object, e As EventArgs) Handles EnableBHODisableiExplorer.Click, DisableBHOEnableiExplorer.Click
+        Try
+            ' 1 sends Internet Explorer pages to Edge, 0 lets Internet Explorer open them.
+            GetOrSetRegistry("HKEY_CURRENT_USER\Software\Policies\Microsoft\Edge\Recommended", "RedirectSitesFromInternetExplorerRedirectMode", False, sender Is EnableBHODisableiExplorer, RegistryValueKind.DWord)
+            MsgBox("Registry Set")
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "EnableBHODisableiExplorer_Click", ex.Message, Erl)
         End Try
     End Sub
 

@@ -42,6 +42,30 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    Private Sub FileZillaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileZillaToolStripMenuItem.Click
+        Try
+            RunMe("FileZilla Client", AppPathFromRegistry("filezilla.exe", ""), "https://filezilla-project.org/download.php?type=client", False, False, False, True)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "FileZillaToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub FileZillaServerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FileZillaServerToolStripMenuItem.Click
+        Try
+            RunMe("FileZilla Server", AppPathFromRegistry("filezilla-server-gui.exe", ""), "https://filezilla-project.org/download.php?type=server", False, False, False, True)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "FileZillaServerToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub HPScanExtendedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HPScanExtendedToolStripMenuItem.Click
+        Try
+            RunMe("HP Scan Extended", AppPathFromRegistry("hpscan.exe", ""), "https://support.hp.com/drivers", False, False, False, True)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "HPScanExtendedToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
     Private Sub AdministrativeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AdministrativeToolStripMenuItem.Click
         Shell("control admintools", AppWinStyle.NormalFocus)
     End Sub
@@ -106,6 +130,10 @@ Partial Public Class frmMain
         Shell("perfmon /rel", AppWinStyle.NormalFocus)
     End Sub
 
+    Private Sub PerformanceMonitorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PerformanceMonitorToolStripMenuItem.Click
+        Shell("perfmon", AppWinStyle.NormalFocus)
+    End Sub
+
     Private Sub DisplaySwitchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DisplaySwitchToolStripMenuItem.Click
         Shell("displayswitch", AppWinStyle.NormalFocus)
     End Sub
@@ -166,6 +194,11 @@ Partial Public Class frmMain
 
     Private Sub DefaultApplicationsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles DefaultApplicationsToolStripMenuItem.Click
         Dim mySetting As String = "ms-settings:defaultapps"
+        OpenASettingPage(mySetting)
+    End Sub
+
+    Private Sub ApplicationInStartupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ApplicationInStartupToolStripMenuItem.Click, AppsInStartupToolStripMenuItem.Click
+        Dim mySetting As String = "ms-settings:startupapps"
         OpenASettingPage(mySetting)
     End Sub
 

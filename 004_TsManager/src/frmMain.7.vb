@@ -34,6 +34,15 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+    Private Sub OutlookKeepsAskingForPasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutlookKeepsAskingForPasswordToolStripMenuItem.Click
+        Try
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Exchange", "AlwaysUseMSOAuthForAutoDiscover", 1, Microsoft.Win32.RegistryValueKind.DWord)
+            MsgBox("Registry Set")
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "OutlookKeepsAskingForPasswordToolStripMenuItem_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
 #Region "Belarc"
     Private Sub BelarcAdvisorToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles BelarcAdvisorToolStripMenuItem.Click
         Try
@@ -65,7 +74,7 @@ Partial Public Class frmMain
     Private Sub ExternalIPCheckToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExternalIPCheckToolStripMenuItem.Click
         Try
             Dim sPath2Exe As String = "c:\Zaldatia\ExtIpCheck\ExtIpCheck.exe"
-            RunMe("Service Check", sPath2Exe, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/ExtIpCheck/ExtIpCheck.Install.exe", False, True, False, False)
+            RunMe("ExtIpCheck", sPath2Exe, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/ExtIpCheck/ExtIpCheck.Install.exe", False, True, False, False)
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "ExternalIPCheckToolStripMenuItem_Click", ex.Message, Erl())
@@ -237,6 +246,22 @@ Partial Public Class frmMain
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DownloadMicrosoftEdgeToolStripMenuItem_Click", ex.Message, Erl())
 
+        End Try
+    End Sub
+
+    Private Sub MicrosoftSupportAndRecoveryAssistantToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicrosoftSupportAndRecoveryAssistantToolStripMenuItem.Click
+        Try
+            Process.Start("https://aka.ms/SaRA-FirstScreen")
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "MicrosoftSupportAndRecoveryAssistantToolStripMenuItem_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
+    Private Sub SpeedTestByOoklaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeedTestByOoklaToolStripMenuItem.Click
+        Try
+            Process.Start("https://www.speedtest.net/")
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "SpeedTestByOoklaToolStripMenuItem_Click", ex.Message, Erl())
         End Try
     End Sub
 

@@ -98,6 +98,19 @@ Partial Public Class frmMain
         End Try
     End Sub
 
+    Private Sub WindowsBorderWidthToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WindowsBorderWidthToolStripMenuItem.Click, WindowsBorderWidthToolStripMenuItem1.Click
+        Try
+            Dim sWidth As String = InputBox("Window border width in pixels:", "Windows Border Width")
+            If IsNumeric(sWidth) Then
+                ' Windows keeps the width as a string, in -15 units per pixel.
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Control Panel\Desktop\WindowMetrics", "PaddedBorderWidth", CStr(CInt(sWidth) * -15), RegistryValueKind.String)
+                LogOff()
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "WindowsBorderWidthToolStripMenuItem_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
     Private Sub LogOff()
         ' Answering No keeps the registry change; it simply takes effect at the next logon.
         If MsgBox("You need to Log Off for the chnages to take effect." & vbCrLf &

@@ -83,7 +83,7 @@ Partial Public Class frmMain
             Dim AppPath As String = "C:\Zaldatia\GR-ResetEval\GR-ResetEval.exe"
             ' The installer host follows gsSugarCrmUrl, so after switching to the secondary CRM
             ' server this downloads from there.
-            RunMe("Winbox", AppPath, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/GR-ResetEval/GR-ResetEval_Install.exe", False, True, False, False)
+            RunMe("GR-ResetEval", AppPath, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/GR-ResetEval/GR-ResetEval_Install.exe", False, True, False, False)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "GRESXiToolStripMenuItem_Click", ex.Message, Erl)
         End Try
@@ -216,6 +216,33 @@ Partial Public Class frmMain
         End Try
     End Sub
 
+    Private Sub GRESXiToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GRESXiToolStripMenuItem.Click
+        Try
+            Dim AppPath As String = "C:\Zaldatia\GR-ESXi\GR-ESXi.exe"
+            RunMe("GR-ESXi", AppPath, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/GR-ESXi/GR-ESXi_Install.exe", False, True, False, False)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "GRESXiToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub GRProcControlToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GRProcControlToolStripMenuItem.Click
+        Try
+            Dim AppPath As String = "C:\Zaldatia\GR-ProcControl\GR-ProcControl.exe"
+            RunMe("GR-ProcControl", AppPath, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/GR-ProcControl/GR-ProcControl_Install.exe", False, True, False, False)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "GRProcControlToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub TicSupportToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TicSupportToolStripMenuItem.Click
+        Try
+            Dim AppPath As String = "C:\Zaldatia\Tic_Support\Tic_Support.exe"
+            RunMe("Tic_Support", AppPath, "https://" + gsSugarCrmUrl + ".zaldatia.com/zips/Tools/Tic_Support/Tic_Support_Install.exe", False, True, False, False)
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "TicSupportToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
     Private Sub DISM_ResetBase_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DISM_ResetBase.Click
         Try
             ' The component cleanup is long-running, so it only starts after an explicit Yes.
@@ -233,6 +260,10 @@ Partial Public Class frmMain
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DISM_ResetBase_Click", ex.Message, Erl)
         End Try
+    End Sub
+
+    Private Sub DSIMRestoreHealthToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DSIMRestoreHealthToolStripMenuItem.Click
+        frmDSIM.Show()
     End Sub
 
     Private Sub HacksToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HacksToolStripMenuItem.Click

@@ -56,7 +56,7 @@ Partial Public Class frmMain2
             Dim bQueryUser As Boolean = RunAndReturnResultOrErrorLocal(gsSystemFolder & "\query.exe", "user", sResults, sErrors, True)
 
             If bQueryUser = True Then
-                Dim sFromQuery() As String = sResults.Split(vbCrLf)
+                Dim sFromQuery() As String = sResults.Split({vbCrLf}, StringSplitOptions.None)
                 For Each currLine As String In sFromQuery
                     ' Trimmed lines of 10 characters or fewer, such as blank lines, are skipped
                     ' before any Substring call.
@@ -124,6 +124,34 @@ Partial Public Class frmMain2
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "AddUserQueryToArray", ex.Message, Erl())
+        End Try
+    End Sub
+
+    Private Sub TimerTime_Tick(sender As Object, e As EventArgs) Handles TimerTime.Tick
+        lblTime.Text = Format(Now, "yyyy-MM-dd HH:mm:ss")
+    End Sub
+
+    Private Sub TimerGetUsers_Tick(sender As Object, e As EventArgs) Handles TimerGetUsers.Tick
+        GetUsers()
+    End Sub
+
+    ''' <summary> Rebuilds the list from moUsers and shows the counts. </summary>
+    Private Sub TimerRefreshList_Tick(sender As Object, e As EventArgs) Handles TimerRefreshList.Tick
+        Try
+            ListView1.Items.Clear()
+            For Each oUser As QueryUser In moUsers
+                Dim lvi As New ListViewItem(oUser.UserName)
+                lvi.SubItems.Add(oUser.SessionName)
+                lvi.SubItems.Add(oUser.ID.ToString)
+                lvi.SubItems.Add(oUser.State)
+                lvi.SubItems.Add(oUser.IdelTime)
+                lvi.SubItems.Add(oUser.LogonTime)
+                ListView1.Items.Add(lvi)
+            Next
+            lblUsers.Text = "Users: " & moUsers.Count
+            lblList.Text = "List Count: " & ListView1.Items.Count
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "TimerRefreshList_Tick", ex.Message, Erl())
         End Try
     End Sub
 

@@ -1,6 +1,103 @@
 Partial Class frmMain2
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    ' Only the session list, the three status labels and the three timers the code uses are made;
+    ' the menu fields copied from frmMain stay declared only.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.moUsers = New List(Of QueryUser)
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.lblTime = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lblUsers = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lblList = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.TimerTime = New System.Windows.Forms.Timer(Me.components)
+        Me.TimerGetUsers = New System.Windows.Forms.Timer(Me.components)
+        Me.TimerRefreshList = New System.Windows.Forms.Timer(Me.components)
+        Me.StatusStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ListView1
+        '
+        Me.ListView1.Columns.Add("User Name", 150)
+        Me.ListView1.Columns.Add("Session Name", 120)
+        Me.ListView1.Columns.Add("ID", 50)
+        Me.ListView1.Columns.Add("State", 80)
+        Me.ListView1.Columns.Add("Idle Time", 80)
+        Me.ListView1.Columns.Add("Logon Time", 150)
+        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.HideSelection = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.TabIndex = 0
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblTime, Me.lblUsers, Me.lblList})
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.TabIndex = 1
+        '
+        'lblTime
+        '
+        Me.lblTime.Name = "lblTime"
+        Me.lblTime.Text = "0000-00-00 00:00:00"
+        '
+        'lblUsers
+        '
+        Me.lblUsers.Name = "lblUsers"
+        Me.lblUsers.Text = "Users: 0"
+        '
+        'lblList
+        '
+        Me.lblList.Name = "lblList"
+        Me.lblList.Text = "List Count: 0"
+        '
+        'TimerTime
+        '
+        Me.TimerTime.Enabled = True
+        Me.TimerTime.Interval = 1000
+        '
+        'TimerGetUsers
+        '
+        Me.TimerGetUsers.Enabled = True
+        Me.TimerGetUsers.Interval = 10000
+        '
+        'TimerRefreshList
+        '
+        Me.TimerRefreshList.Enabled = True
+        Me.TimerRefreshList.Interval = 3000
+        '
+        'frmMain2
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(700, 250)
+        Me.Controls.Add(Me.ListView1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.Name = "frmMain2"
+        Me.Text = "Ts2"
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents ToolStripMenuComputer As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CommandPromptUserLevelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -111,14 +111,9 @@ Partial Public Class frmMain2
     ''' </summary>
     Friend WithEvents TimerRefreshList As System.Windows.Forms.Timer
 
+    Private msModuleName As String = "frmMain2"
     ''' <summary>
-    ''' This string is Nothing until assigned. Calling its members, such as Length or Trim, before
-    ''' that throws NullReferenceException.
-    ''' </summary>
-    Private msModuleName As String
-    ''' <summary>
-    ''' This list is Nothing until one is assigned. Reading Count or looping over it before then
-    ''' throws NullReferenceException. Replacing the reference gives readers the new list, while
+    ''' InitializeComponent makes this list. Replacing the reference gives readers the new list, while
     ''' clearing it in place also empties it for any code still holding the old reference.
     ''' </summary>
     Private moUsers As List(Of QueryUser)

@@ -1,0 +1,61 @@
+' Shared helpers of the tests: the command log of the Windows command stand-ins, message pumping
+' and starting a program of this build under Mono.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module TestEnv
+    ''' <summary>The Windows command stand-ins go first on PATH, so no real command is reached.</summary>
+    Sub New()
+        Dim sCommands As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "commands"))
+        Environment.SetEnvironmentVariable("PATH", sCommands & ":" & Environment.GetEnvironmentVariable("PATH"))
+    End Sub
+
+    Public ReadOnly Property BinFolder As String = AppDomain.CurrentDomain.BaseDirectory
+
+    Public ReadOnly Property CommandsLog As String
+        Get
+            Dim sLog As String = Environment.GetEnvironmentVariable("WINDOWS_COMMANDS_LOG")
+            If String.IsNullOrEmpty(sLog) Then
+                sLog = Path.Combine(Path.GetTempPath(), "windows-commands-tests.log")
+                Environment.SetEnvironmentVariable("WINDOWS_COMMANDS_LOG", sLog)
+            End If
+            Return sLog
+        End Get
+    End Property
+
+    Public Sub ClearLog()
+        File.WriteAllText(CommandsLog, "")
+    End Sub
+
+    Public Function LogLines() As String()
+        If Not File.Exists(CommandsLog) Then Return New String() {}
+        Return File.ReadAllLines(CommandsLog)
+    End Function
+
+    ''' <summary>Pumps the message loop until the condition holds or the time is out.</summary>
+    Public Function PumpUntil(bDone As Func(Of Boolean), dSeconds As Double) As Boolean
+        Dim dEnd As Date = Now.AddSeconds(dSeconds)
+        Do
+            Application.DoEvents()
+            If bDone() Then Return True
+            Threading.Thread.Sleep(20)
+        Loop While Now < dEnd
+        Return bDone()
+    End Function
+
+    Public Function WaitForLog(sLine As String, dSeconds As Double) As Boolean
+        Return PumpUntil(Function() LogLines().Contains(sLine), dSeconds)
+    End Function
+
+    ''' <summary>Starts one of the programs of this build with Mono, as a user starts it.</summary>
+    Public Function StartProgram(sExe As String, sArguments As String) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(BinFolder, sExe) & """ " & sArguments)
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Return Process.Start(psi)
+    End Function
+
+    Public Sub StopProgram(p As Process)
+        If Not p.HasExited Then p.Kill()
+        p.WaitForExit()
+    End Sub
+End Module
