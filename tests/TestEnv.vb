@@ -1,24 +1,24 @@
-' Shared helpers of the tests: the command log of the Windows command stand-ins, message pumping
+' Shared helpers of the tests: the Windows command stand-ins and their log, message pumping
 ' and starting a program of this build under Mono.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module TestEnv
-    ''' <summary>The Windows command stand-ins go first on PATH, so no real command is reached.</summary>
+    ''' <summary>The Windows command stand-ins go first on PATH, so no real command is reached; the
+    ''' stand-ins' files default to the temp folder.</summary>
     Sub New()
         Dim sCommands As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "commands"))
         Environment.SetEnvironmentVariable("PATH", sCommands & ":" & Environment.GetEnvironmentVariable("PATH"))
+        For Each sName As String In {"WINDOWS_COMMANDS_LOG", "TSMANAGER_SESSIONS", "TSMANAGER_TASKS"}
+            If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(sName)) Then
+                Environment.SetEnvironmentVariable(sName, Path.Combine(Path.GetTempPath(), "tests-" & sName.ToLower))
+            End If
+        Next
     End Sub
 
     Public ReadOnly Property BinFolder As String = AppDomain.CurrentDomain.BaseDirectory
-
     Public ReadOnly Property CommandsLog As String
         Get
-            Dim sLog As String = Environment.GetEnvironmentVariable("WINDOWS_COMMANDS_LOG")
-            If String.IsNullOrEmpty(sLog) Then
-                sLog = Path.Combine(Path.GetTempPath(), "windows-commands-tests.log")
-                Environment.SetEnvironmentVariable("WINDOWS_COMMANDS_LOG", sLog)
-            End If
-            Return sLog
+            Return Environment.GetEnvironmentVariable("WINDOWS_COMMANDS_LOG")
         End Get
     End Property
 
