@@ -76,6 +76,11 @@ Public Module TsManagerEnv
         Return lsSeen
     End Function
 
+    ''' <summary>What TsManager's WriteToErrorLog has written so far.</summary>
+    Public Function ErrorLogText() As String
+        Return If(File.Exists(TsManager.sErrorLogFile), File.ReadAllText(TsManager.sErrorLogFile), "")
+    End Function
+
     Public Function AllControls(c As Control) As List(Of Control)
         Dim l As New List(Of Control)
         For Each child As Control In c.Controls
