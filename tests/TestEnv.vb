@@ -5,8 +5,10 @@
 Public Module TestEnv
     ''' <summary>The Windows command stand-ins go first on PATH, so no real command is reached; the
     ''' stand-ins' files default to the temp folder.</summary>
+    Public ReadOnly Property BinFolder As String = Path.GetDirectoryName(GetType(TestEnv).Assembly.Location)
+
     Sub New()
-        Dim sCommands As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "commands"))
+        Dim sCommands As String = Path.GetFullPath(Path.Combine(BinFolder, "..", "..", "..", "..", "stubs", "commands"))
         Environment.SetEnvironmentVariable("PATH", sCommands & ":" & Environment.GetEnvironmentVariable("PATH"))
         For Each sName As String In {"WINDOWS_COMMANDS_LOG", "TSMANAGER_SESSIONS", "TSMANAGER_TASKS"}
             If String.IsNullOrEmpty(Environment.GetEnvironmentVariable(sName)) Then
@@ -15,7 +17,6 @@ Public Module TestEnv
         Next
     End Sub
 
-    Public ReadOnly Property BinFolder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Property CommandsLog As String
         Get
             Return Environment.GetEnvironmentVariable("WINDOWS_COMMANDS_LOG")

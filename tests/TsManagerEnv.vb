@@ -90,3 +90,21 @@ Public Module TsManagerEnv
         Return l
     End Function
 End Module
+
+''' <summary>The TsManager tests share one main form; after the last of them every form is disposed
+''' here, on the tests' thread, so that Mono does not finalize live controls when the run ends.</summary>
+<CollectionDefinition("TsManager")>
+Public Class TsManagerCollection
+    Implements ICollectionFixture(Of FormsDisposer)
+End Class
+
+Public Class FormsDisposer
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            frm.Dispose()
+        Next
+        TsManager.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+End Class

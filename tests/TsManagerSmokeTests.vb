@@ -1,3 +1,4 @@
+<Collection("TsManager")>
 Public Class TsManagerSmokeTests
     <Fact>
     Public Sub Smoke()

@@ -45,7 +45,7 @@ Public Class frmActiveDirectoryUsers
                     For Each sLine In ResultArray
                         ' Skips blank entries left by the line split and the dashed line under the
                         ' column headings.
-                        If sLine.Trim = "" Or sLine.Contains("----") Then
+                        If sLine.Trim = "" Or sLine.Contains("----") Or sLine.Contains("SamAccountName") Then
                         Else
                             ' A line without a "\" throws at index 1. The Catch logs it, and the
                             ' rest of the list is not loaded.

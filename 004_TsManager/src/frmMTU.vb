@@ -127,7 +127,7 @@ Public Class frmMTU
                 If properties.GetIPv4Properties.IsDhcpEnabled = True Then
                     sIP = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\services\Tcpip\Parameters\Interfaces\" & GetIdOfCard(networkAdaptor.Description), "DhcpIPAddress", "N/A").ToString()
                 Else
-                    Dim ar() As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\services\Tcpip\Parameters\Interfaces\" & GetIdOfCard(networkAdaptor.Description), "IPAddress", "N/A")
+                    Dim ar() As String = If(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\services\Tcpip\Parameters\Interfaces\" & GetIdOfCard(networkAdaptor.Description), "IPAddress", Nothing), {"N/A"})
                     For Each sTemp As String In ar
                         sIP = sIP & sTemp & ", "
                     Next

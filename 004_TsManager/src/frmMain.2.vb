@@ -311,12 +311,12 @@ Partial Public Class frmMain
         lblLogOffIn_Seperator.Visible = mbLogOffIn
         lblLogOffIn_Text.Visible = mbLogOffIn
         If mbLogOffIn Then
-            ' Counts down by one per tick; nothing here clears mbLogOffIn, so once the count is at
-            ' zero or below, shutdown /l runs again on every later tick.
+            ' Counts down by one per tick; at zero the countdown ends, so shutdown /l runs once.
             miLogOffInSeconds -= 1
             lblLogOffIn_Text.Text = SecondsToText(miLogOffInSeconds, UpToUnit.Hours)
             If miLogOffInSeconds <= 0 Then
                 ' This logs off the user running this program.
+                mbLogOffIn = False
                 Shell("shutdown /l")
             End If
         End If

@@ -96,6 +96,10 @@ Public Class frmMyLook
 			GetOrSetRegistry("HKEY_CURRENT_USER\Software\Policies\Microsoft\Edge\Recommended", "SyncDisabled", True, chkEdgeDisableSync.Checked, RegistryValueKind.DWord)
 			GetOrSetRegistry("HKEY_CURRENT_USER\Software\Policies\Microsoft\Edge\Recommended", "RedirectSitesFromInternetExplorerRedirectMode", True, chkEdgeRedirectFromIE.Checked, RegistryValueKind.DWord)
 
+			'Foxit Reader
+			GetOrSetRegistry("HKEY_CURRENT_USER\Software\Foxit Software\Foxit Reader 9.0\Preferences\Registration", "bShowRegisterDlg", True, chkFixit_Turn_On_Registration.Checked, RegistryValueKind.DWord)
+			GetOrSetRegistry("HKEY_CURRENT_USER\Software\Foxit Software\Foxit Reader 9.0\plugins\Updater", "UpdateMode", True, chkFixit_AutoUpdate.Checked, RegistryValueKind.DWord)
+
 			SetStatus("Loaded")
 
 		Catch ex As Exception

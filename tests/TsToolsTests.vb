@@ -1,0 +1,575 @@
+Imports Microsoft.Win32
+
+' TsManager's launchers, repair, information and third-party tools, activation and the program's
+' own items (jobs J12-J15 and J27-J48 of tsmanager-jobs.md), each run from the real frmMain.
+Public Class TsToolsTests
+    Private ReadOnly M As TsManager.frmMain = MainForm()
+
+#Region "Helpers"
+    ''' <summary>What TsManager's error log gained while the action ran.</summary>
+    Private Function NewErrors(action As Action) As String
+        Dim iBefore As Integer = ErrorLogText().Length
+        action()
+        Return ErrorLogText().Substring(iBefore)
+    End Function
+
+    ''' <summary>Runs the action, answering each message box with sButton; returns the error log's gain.</summary>
+    Private Function NewErrorsAnswering(sButton As String, action As Action) As String
+        Return NewErrors(Sub() Answering(sButton, action))
+    End Function
+
+    ''' <summary>For a handler with no Catch that hands a URL to Process.Start: Mono can't open it, so the
+    ''' click fails with the Win32Exception of that Process.Start, called by the handler itself.</summary>
+    Private Sub FailsOnlyAtProcessStart(item As ToolStripMenuItem)
+        Dim ex As ComponentModel.Win32Exception = Assert.Throws(Of ComponentModel.Win32Exception)(Sub() item.PerformClick())
+        Assert.Matches("Process\.Start \(System\.String fileName\)[^\n]*\n\s*at TsManager\.frmMain\." & item.Name & "_Click", ex.StackTrace)
+    End Sub
+
+    Private Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault
+    End Function
+
+    ''' <summary>Runs the action that opens a T with ShowDialog, checks the dialog and closes it;
+    ''' message boxes met on the way are answered OK. Returns their texts.</summary>
+    Private Function InDialog(Of T As Form)(action As Action, check As Action(Of T)) As List(Of String)
+        Dim oError As Exception = Nothing
+        Dim bSeen As Boolean = False
+        Dim lsBoxes As New List(Of String)
+        OnModal(action, Sub(frm)
+                            If TypeOf frm Is T Then
+                                If bSeen Then Return
+                                bSeen = True
+                                Try
+                                    check(DirectCast(frm, T))
+                                Catch ex As Exception
+                                    oError = ex
+                                End Try
+                                frm.Close()
+                            Else
+                                Dim btn As Button = AllControls(frm).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK")
+                                If btn Is Nothing Then Return
+                                lsBoxes.Add(String.Join(" ", AllControls(frm).Select(Function(c) c.Text)))
+                                btn.PerformClick()
+                            End If
+                        End Sub)
+        If oError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(oError).Throw()
+        Assert.True(bSeen, GetType(T).Name & " was not shown")
+        Return lsBoxes
+    End Function
+
+    ''' <summary>Points App Paths\sExe at a command stand-in for the action, then removes the key.</summary>
+    Private Sub WithAppPath(sExe As String, sStandIn As String, action As Action)
+        Dim sKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\" & sExe
+        Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey(sKey)
+            oKey.SetValue("", Path.Combine(StandInFolder(), sStandIn))
+        End Using
+        Try
+            action()
+        Finally
+            Registry.LocalMachine.DeleteSubKeyTree(sKey, False)
+        End Try
+    End Sub
+
+    Private Function StandInFolder() As String
+        Return Environment.GetEnvironmentVariable("PATH").Split(":"c)(0)
+    End Function
+
+    ''' <summary>The processor key that PC Info and Overview read, while the action runs (Mono's registry has none).</summary>
+    Private Sub WithProcessorKey(action As Action)
+        Const sKey As String = "HARDWARE\DESCRIPTION\System\CentralProcessor\0"
+        Dim bMade As Boolean = Registry.LocalMachine.OpenSubKey(sKey) Is Nothing
+        Dim sRoot As String = If(Registry.LocalMachine.OpenSubKey("HARDWARE") Is Nothing, "HARDWARE", sKey)
+        If bMade Then
+            Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey(sKey)
+                oKey.SetValue("ProcessorNameString", " Test CPU @ 2.50GHz ")
+                oKey.SetValue("Identifier", "Test Family 6")
+                oKey.SetValue("~mhz", 2500, RegistryValueKind.DWord)
+            End Using
+        End If
+        Try
+            action()
+        Finally
+            If bMade Then Registry.LocalMachine.DeleteSubKeyTree(sRoot, False)
+        End Try
+    End Sub
+#End Region
+
+#Region "C. Launchers"
+    <Fact>
+    Public Sub J12_MmcSnapIn_PathIsLoggedAndBareMmcReachesStandIn()
+        ' mmc by gsSystemFolder path (most items): fails here only at RunMyProcess, which logs it.
+        Dim sErr As String = NewErrors(Sub() M.DeviceManagerToolStripMenuItem.PerformClick())
+        Assert.Contains("Routine: RunMyProcess", sErr)
+        Assert.Contains(TsManager.gsSystemFolder & "\mmc.exe devmgmt.msc", sErr)
+        ' gpmc goes through Shell by bare name.
+        ClearLog()
+        M.GroupPolicyManagementToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("mmc.exe gpmc.msc", 5))
+    End Sub
+
+    <Fact>
+    Public Sub J13_ControlPanelApplets()
+        ClearLog()
+        M.ComputerPropertiesToolStripMenuItem.PerformClick()
+        M.DesktopIconsToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("control system", 5))
+        Assert.True(WaitForLog("rundll32.exe shell32.dll,Control_RunDLL desk.cpl,,0", 5))
+        Dim sErr As String = NewErrors(Sub() M.ProgramsAndFeaturesToolStripMenuItem.PerformClick())
+        Assert.Contains(TsManager.gsSystemFolder & "\control.exe appwiz.cpl", sErr)
+        ' Devices and Printers: the shell folder fails and is logged, "control printers" still runs.
+        sErr = NewErrors(Sub() M.DevicesAndPrintersToolStripMenuItem.PerformClick())
+        Assert.Contains("DevicesAndPrintersToolStripMenuItem_Click_1", sErr)
+        Assert.True(WaitForLog("control printers", 5))
+    End Sub
+
+    <Fact>
+    Public Sub J14_SettingsPages()
+        Dim sErr As String = NewErrors(Sub() M.DisplayScreensToolStripMenuItem.PerformClick())
+        Assert.Contains("Routine: OpenASettingPage", sErr)
+        Assert.Contains("ms-settings:display", sErr)
+        ClearLog()
+        M.ViewHistoryToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("explorer windowsdefender://History", 5))
+    End Sub
+
+    <Fact>
+    Public Sub J15_BuiltInPrograms()
+        ClearLog()
+        M.OpenWindowsExplorerToolStripMenuItem.PerformClick()
+        M.StepsRecorderToolStripMenuItem.PerformClick()
+        M.FileSignatureVerificationToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("explorer /root,", 5))
+        Assert.True(WaitForLog("psr.exe", 5))
+        Assert.True(WaitForLog("sigverif.exe", 5))
+        Dim sErr As String = NewErrors(Sub() M.ToolStripMenuItem30.PerformClick())
+        Assert.Contains(TsManager.gsSystemFolder & "\cmd.exe", sErr)
+    End Sub
+#End Region
+
+#Region "F. Maintenance and repair"
+    <Fact>
+    Public Sub J27_SfcAndDismResetBase_RunOnlyAfterYes()
+        Dim sErr As String = NewErrors(Sub() M.SystemFileChecksfcToolStripMenuItem.PerformClick())
+        Assert.Contains("SystemFileChecksfcToolStripMenuItem_Click", sErr)
+        Assert.DoesNotContain("DISM_ResetBase_Click", NewErrorsAnswering("No", Sub() M.DISM_ResetBase.PerformClick()))
+        Assert.Contains("DISM_ResetBase_Click", NewErrorsAnswering("Yes", Sub() M.DISM_ResetBase.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub J27_ServerMaintenance_ScanShowsTheResultFile()
+        Dim sResult As String = TsManager.gsAppPath & "\SfcResult.txt"
+        File.WriteAllText(sResult, "Windows Resource Protection did not find any integrity violations.")
+        Try
+            Dim sText As String = ""
+            Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmServerMaintenance)(
+                Sub() M.ServerMaintenanceToolStripMenuItem.PerformClick(),
+                Sub(frm)
+                    frm.cmdSfcScanNow.PerformClick()
+                    sText = frm.txtSfcResult.Text
+                End Sub))
+            Assert.Contains("RunSfcScanNowAndReturnResult", sErr)
+            Assert.StartsWith("Windows Resource Protection did not find", sText)
+            Assert.Contains("Scan Finished @", sText)
+        Finally
+            File.Delete(sResult)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J27_DsimRestoreHealth_RunsDismThroughPowerShell()
+        ClearLog()
+        Dim lsBoxes As List(Of String) = Answering("OK", Sub()
+                                                            M.DSIMRestoreHealthToolStripMenuItem.PerformClick()
+                                                            PumpUntil(Function() Opened(Of TsManager.frmDSIM)() Is Nothing, 10)
+                                                        End Sub)
+        Assert.Contains("powershell.exe DISM /Online /Cleanup-Image /RestoreHealth", LogLines())
+        Assert.Single(lsBoxes)
+        Assert.Null(Opened(Of TsManager.frmDSIM)())
+    End Sub
+
+    <Fact>
+    Public Sub J28_DeleteIconCache_DeletesTheFileAndRestarts()
+        Dim sFile As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\IconCache.db"
+        File.WriteAllText(sFile, "cache")
+        Try
+            ClearLog()
+            Answering("Yes", Sub() M.DToolStripMenuItem1.PerformClick())
+            Assert.False(File.Exists(sFile))
+            Assert.True(WaitForLog("shutdown /r /f /t 15", 5))
+            ' No file: the user is told, nothing restarts.
+            ClearLog()
+            Assert.Single(Answering("OK", Sub() Answering("Yes", Sub() M.DToolStripMenuItem1.PerformClick())))
+            PumpUntil(Function() False, 0.5)
+            Assert.Empty(LogLines())
+        Finally
+            File.Delete(sFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J29_FlushDnsAndMtuForm()
+        ClearLog()
+        Assert.Single(Answering("OK", Sub() M.FlushDNSToolStripMenuItem.PerformClick()))
+        Assert.Contains("ipconfig /flushdns", LogLines())
+        M.MTUFixToolStripMenuItem.PerformClick()
+        Dim frm As TsManager.frmMTU = Opened(Of TsManager.frmMTU)()
+        Try
+            Assert.NotNull(frm)
+            Assert.Equal(Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces.Select(Function(n) n.Name).OrderBy(Function(s) s),
+                         frm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).OrderBy(Function(s) s))
+        Finally
+            frm?.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J30_Printers_ListFromWmiAndPrinterPortsOffersDownload()
+        Dim iPrinters As Integer = New System.Management.ManagementObjectSearcher("Select * from Win32_Printer").Get.Count
+        Using frm As New TsManager.frmPrinterPorts
+            frm.Show()
+            Assert.Equal(iPrinters, frm.ListView1.Items.Count)
+            frm.Close()
+        End Using
+        Assert.Equal("", NewErrors(Sub() Assert.Single(Answering("No", Sub() M.PrinterPortsToolStripMenuItem.PerformClick()))))
+    End Sub
+
+    <Fact>
+    Public Sub J31_OutlookTempFolders_ListsEachUsersFolderAndSize()
+        Const sSid As String = "S-1-5-21-1111111111-2222222222-3333333333-1001"
+        Dim sProfiles As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList\" & sSid
+        Dim sOffice As String = sSid & "\SOFTWARE\Microsoft\Office\16.0\Outlook\Security"
+        Dim sFolder As String = Path.Combine(Path.GetTempPath, "tsc-olk-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllBytes(Path.Combine(sFolder, "a.tmp"), New Byte(2599999) {})
+        Registry.LocalMachine.CreateSubKey(sProfiles).SetValue("ProfileImagePath", "C:\Users\olkuser")
+        Registry.Users.CreateSubKey(sOffice).SetValue("OutlookSecureTempFolder", sFolder)
+        Dim frm As TsManager.frmOutlookTempFolders = Nothing
+        Try
+            M.ToolStripMenuItem51.PerformClick()
+            frm = Opened(Of TsManager.frmOutlookTempFolders)()
+            Dim oRow As ListViewItem = frm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "olkuser")
+            Assert.Equal(sFolder, oRow.SubItems(2).Text)
+            Assert.Equal(FormatNumber(3, 1), oRow.SubItems(3).Text)
+            Assert.True(CDbl(frm.lblTotalSpace.Text) >= 3)
+        Finally
+            frm?.Close()
+            Registry.LocalMachine.DeleteSubKeyTree(sProfiles, False)
+            Registry.Users.DeleteSubKeyTree(sSid, False)
+            Directory.Delete(sFolder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J32_CleanupTools_DownloadFailureIsLoggedThenIcSweepRunFails()
+        ' CCleaner not installed, declined: nothing is fetched or run.
+        Assert.Equal("", NewErrorsAnswering("No", Sub() M.CCleanerToolStripMenuItem.PerformClick()))
+        ' ICSweep accepted: the download fails (logged), then the sweep itself is started and fails here.
+        Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.DeleteTempIntrnFilesToolStripMenuItem.PerformClick())
+        Assert.Contains("Module Name: Downloader_class", sErr)
+        Assert.Contains("Delete_Temporary_Internet_Files_Install.exe", sErr)
+        Assert.Contains("ICSweep.exe /ALL", sErr)
+        Assert.Equal("Finished.", M.lblStatus.Text)
+    End Sub
+#End Region
+
+#Region "G. Information"
+    <Fact>
+    Public Sub J33_PcInfo_FillsFromThisMachine()
+        WithProcessorKey(
+            Sub()
+                Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmPcInfo)(
+                    Sub() M.PCInfoToolStripMenuItem.PerformClick(),
+                    Sub(frm)
+                        Assert.Equal(TsManager.My.User.Name, frm.txtUserName.Text)
+                        Assert.Equal(Environment.MachineName, frm.txtComputerName.Text)
+                        Assert.Equal("Test CPU @ 2.50GHz", frm.txtCpuName.Text)
+                        Assert.Equal(TsManager.GetIPv4Addresses(), frm.txtInternalIP.Text)
+                        Assert.StartsWith("Last Read:", frm.lblStatus.Text)
+                    End Sub))
+                Assert.Contains("WMIC.exe", sErr)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J34_OverviewAndSimpleStats_FillAfterOneMoment()
+        WithProcessorKey(
+            Sub()
+                M.OverviewToolStripMenuItem.PerformClick()
+                Dim frm As TsManager.frmOverview = Opened(Of TsManager.frmOverview)()
+                Try
+                    Assert.Null(Opened(Of TsManager.frmOneMoment)())
+                    Assert.Equal("Test CPU @ 2.50GHz", frm.lblCPUName.Text)
+                    Assert.NotEqual(0, frm.lstLocalDrives.Items.Count)
+                    ' Processes come from the WMI stand-in with their command line from Win32_Process.
+                    Dim oMe As ListViewItem = frm.lstProcesses.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Process.GetCurrentProcess.Id))
+                    Assert.Contains("xunit.console", oMe.SubItems(4).Text)
+                Finally
+                    frm?.Close()
+                End Try
+            End Sub)
+        M.StatsToolStripMenuItem.PerformClick()
+        Dim frmStats As TsManager.frmStats = Opened(Of TsManager.frmStats)()
+        Try
+            Assert.Null(Opened(Of TsManager.frmOneMoment)())
+            Dim iFixed As Integer = IO.DriveInfo.GetDrives.Count(Function(d) d.DriveType = IO.DriveType.Fixed AndAlso d.IsReady)
+            Assert.Equal(iFixed, frmStats.StatusStrip.Items.OfType(Of ToolStripProgressBar).Count(Function(p) p.Name.StartsWith("ProgressBar-")))
+        Finally
+            frmStats?.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J35_NetworkInfo_ListsTheCardsAndAsksPowerShell()
+        ClearLog()
+        M.NetworkCardInformationToolStripMenuItem.PerformClick()
+        Dim frm As TsManager.frmNetworkInfo = Opened(Of TsManager.frmNetworkInfo)()
+        Try
+            Assert.Equal(Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces.Length, frm.ListView1.Items.Count)
+            Assert.Contains(LogLines(), Function(s) s.StartsWith("powershell Get-NetConnectionProfile"))
+        Finally
+            frm?.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J36_ActiveDirectoryUsers_ParsedIntoTheList()
+        ' A powershell.exe ahead of the stand-ins answers as Get-ADUser does.
+        Dim sDir As String = Path.Combine(Path.GetTempPath, "tsc-ad-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sDir)
+        File.WriteAllText(Path.Combine(sDir, "powershell.exe"),
+            "#!/bin/bash" & vbLf & "printf '%s\n' ""powershell.exe $*"" >> ""$WINDOWS_COMMANDS_LOG""" & vbLf &
+            "printf '\r\nname          SamAccountName\r\n----          --------------\r\nAlice Smith   asmith\r\nBob Jones     bjones\r\n\r\n'" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(sDir, "powershell.exe") & """").WaitForExit()
+        Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", sDir & ":" & sPath)
+        Try
+            ClearLog()
+            InDialog(Of TsManager.frmActiveDirectoryUsers)(
+                Sub() M.ListActiveUsersToolStripMenuItem.PerformClick(),
+                Sub(frm)
+                    Dim lsRows = frm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text.Trim).ToList
+                    Assert.Equal({"Alice Smith|asmith", "Bob Jones|bjones"}, lsRows)
+                    Assert.Equal("2", frm.lblListCount.Text)
+                End Sub)
+            Assert.Contains("powershell.exe Get-ADUser -Filter * -Properties * | Select-Object name, SamAccountName", LogLines())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", sPath)
+            Directory.Delete(sDir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J37_CommandList_SearchSelectsEachMatchInTurn()
+        InDialog(Of TsManager.frmCommandList)(
+            Sub() M.CommandListToolStripMenuItem.PerformClick(),
+            Sub(frm)
+                Dim sText As String = frm.txtCommands.Text.ToUpper
+                frm.txtSearch.Text = "shutdown "
+                frm.cmdSearch.PerformClick()
+                Assert.Equal(sText.IndexOf("SHUTDOWN"), frm.txtCommands.SelectionStart)
+                Assert.Equal("shutdown".Length, frm.txtCommands.SelectionLength)
+                frm.cmdSearch.PerformClick()
+                Assert.Equal(sText.IndexOf("SHUTDOWN", sText.IndexOf("SHUTDOWN") + 1), frm.txtCommands.SelectionStart)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J18_EncryptedDriveManager_AsksManageBdeForEachFixedDrive()
+        Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmEncryptedDriveManager)(
+            Sub() M.ListEncryptedDrivesToolStripMenuItem.PerformClick(),
+            Sub(frm) Assert.Equal(0, frm.ListView1.Items.Count)))
+        Assert.Contains("FileName: " & TsManager.gsSystemFolder & "\Manage-bde" & vbCrLf & "Arguments: -status ", sErr)
+    End Sub
+
+    <Fact>
+    Public Sub J5_KillTaskByName_UsersFromTheSessionList()
+        M.TaskKillerByNameToolStripMenuItem.PerformClick()
+        Dim frm As TsManager.frmKillTaskByName = Opened(Of TsManager.frmKillTaskByName)()
+        Try
+            Dim lsUsers = M.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToList
+            Assert.Equal({"alice", "bob"}, lsUsers.Select(Function(s) s.ToLower))
+            Assert.Equal({"_Select_One_"}.Concat(lsUsers), frm.cboUserName.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            Assert.False(frm.cmdKill.Enabled)
+            frm.cboUserName.SelectedIndex = 1
+            frm.txtTask.Text = "notepad.exe"
+            Assert.True(frm.cmdKill.Enabled)
+        Finally
+            frm?.Close()
+        End Try
+    End Sub
+#End Region
+
+#Region "H. Third-party tools"
+    <Fact>
+    Public Sub J38_RemoteSupport_AnyDeskDownloadAndRemoteDesktop()
+        Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.AnyDeskToolStripMenuItem.PerformClick())
+        Assert.Contains("https://sugarcrm.zaldatia.com/zips/Tools/AnyDesk/AnyDesk_Install.exe", sErr)
+        ClearLog()
+        M.RemoteDesktopConnectionToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("mstsc", 5))
+    End Sub
+
+    <Fact>
+    Public Sub J39_NetworkTools_RunMeDownloadsOrOpensThePage()
+        Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.PuttyToolStripMenuItem.PerformClick())
+        Assert.Contains("Module Name: Downloader_class", sErr)
+        Assert.Contains("https://sugarcrm.vendor.example/zips/Tools/Putty/putty.install.exe", sErr)
+        ' Declined: nothing happens.
+        Assert.Equal("", NewErrorsAnswering("No", Sub() M.PuttyToolStripMenuItem.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub J40_DiskTools_RunMyExeDownloadsToTemp()
+        Dim lsSeen As New List(Of String)
+        Dim sErr As String = NewErrors(Sub() lsSeen = Answering("Yes", Sub() M.WinDirStatToolStripMenuItem.PerformClick()))
+        Assert.Single(lsSeen)
+        Assert.Contains("https://sugarcrm.zaldatia.com/zips/Tools/WinDirStat/WinDirStat.install.exe", sErr)
+        Assert.Equal("Done", M.lblStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J41_WindowsActivation_FormReadsTheKeys()
+        ClearLog()
+        Dim sErr As String = NewErrors(Sub() M.WindowsActivationToolStripMenuItem.PerformClick())
+        Dim frm As TsManager.frmActivation = Opened(Of TsManager.frmActivation)()
+        Try
+            Assert.NotNull(frm)
+            Assert.Contains(LogLines(), Function(s) s.StartsWith("powershell") AndAlso s.Contains("OA3xOriginalProductKey"))
+            Assert.Contains("wi.exe", sErr)
+            ClearLog()
+            frm.cmdPhoneActivation.PerformClick()
+            Assert.True(WaitForLog("slui 4", 5))
+        Finally
+            frm?.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J42_OfficeActivation_RunsOsppAndDownloadPagesAreLogged()
+        ClearLog()
+        InDialog(Of TsManager.frmOfficeActivation)(Sub() M.LicenseActivationToolStripMenuItem.PerformClick(), Sub(frm) Assert.Equal(0, frm.ListView1.Items.Count))
+        Assert.Contains(LogLines(), Function(s) s = "cscript ospp.vbs /dstatus")
+        FailsOnlyAtProcessStart(M.Office365OnlineToolStripMenuItem)
+    End Sub
+
+    <Fact>
+    Public Sub J43_DesktopApps_AppPathStartsTheProgramElseTheWebPage()
+        ClearLog()
+        WithAppPath("7zFM.exe", "notepad", Sub() M.ZipToolStripMenuItem.PerformClick())
+        Assert.True(WaitForLog("notepad", 5))
+        ' Not installed, Yes: the download page goes to the browser.
+        Assert.Single(Answering("Yes", Sub() FailsOnlyAtProcessStart(M.ZipToolStripMenuItem)))
+    End Sub
+
+    <Fact>
+    Public Sub J44_Browsers_ChromeOpensGoogleAndEdgeUriIsLogged()
+        ClearLog()
+        WithAppPath("chrome.exe", "notepad", Sub() M.GoogleChromeToolStripMenuItem.PerformClick())
+        Assert.True(WaitForLog("notepad http://www.google.ca", 5))
+        Dim sErr As String = NewErrors(Sub() M.MicrosoftEdgeToolStripMenuItem.PerformClick())
+        Assert.Contains("Routine: MicrosoftEdgeToolStripMenuItem_Click", sErr)
+    End Sub
+
+    <Fact>
+    Public Sub J45_DownloadPages_FailOnlyAtTheBrowser()
+        FailsOnlyAtProcessStart(M.MalwarebytesToolStripMenuItem)
+    End Sub
+#End Region
+
+#Region "I. The program itself"
+    <Fact>
+    Public Sub J46_UpdateProgram_DownloadsThenClosesTheMainForm()
+        Dim bClosing As Boolean = False
+        Dim oCancel As FormClosingEventHandler = Sub(s, e)
+                                                     bClosing = True
+                                                     e.Cancel = True
+                                                 End Sub
+        AddHandler M.FormClosing, oCancel
+        Try
+            Dim sErr As String = NewErrors(Sub() M.UpdateProgramToolStripMenuItem.PerformClick())
+            Assert.Contains("https://sugarcrm.zaldatia.com/zips/Tools/TsManager/TsManager_Install.exe", sErr)
+            Assert.StartsWith("Download failed", M.lblStatus.Text)
+            Assert.True(bClosing)
+        Finally
+            RemoveHandler M.FormClosing, oCancel
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J47_GoToSugarCrm2_SwitchesTheDownloadHostAndBlinks()
+        Try
+            M.GoToSugarCRM2ToolStripMenuItem.PerformClick()
+            Assert.Equal("sugarcrm2", TsManager.gsSugarCrmUrl)
+            Assert.True(M.lblBackDoor.Visible)
+            Dim oFirst As Drawing.Color = M.lblBackDoor.BackColor
+            Assert.True(PumpUntil(Function() M.lblBackDoor.BackColor <> oFirst, 2))
+            Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.GRResetEvalToolStripMenuItem.PerformClick())
+            Assert.Contains("https://sugarcrm2.zaldatia.com/zips/Tools/GR-ResetEval/", sErr)
+        Finally
+            TsManager.gsSugarCrmUrl = "sugarcrm"
+            M.lblBackDoor.Visible = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J48_KeepOnTopAndTs2()
+        M.KeepOnTopToolStripMenuItem.PerformClick()
+        Assert.True(M.TopMost)
+        Assert.Equal(Drawing.Color.LightGreen, M.KeepOnTopToolStripMenuItem.BackColor)
+        M.KeepOnTopToolStripMenuItem.PerformClick()
+        Assert.False(M.TopMost)
+        M.Ts2ToolStripMenuItem.PerformClick()
+        Dim frm As TsManager.frmMain2 = Opened(Of TsManager.frmMain2)()
+        Try
+            Assert.True(frm.Visible)
+            Assert.Equal(M.Top - frm.Height - 20, frm.Top)
+            Assert.True(PumpUntil(Function() frm.lblTime.Text Like "####-##-## ##:##:##", 3))
+        Finally
+            frm?.Close()
+        End Try
+    End Sub
+#End Region
+
+#Region "Rules the launchers rest on"
+    <Theory>
+    <InlineData("AppPaths", "C:\Tools\x.exe")>
+    <InlineData("DisplayIcon", "C:\Tools\x.exe")>
+    <InlineData("InstallLocation", "C:\Tools\x.exe")>
+    <InlineData("None", "")>
+    Public Sub AppPathFromRegistry_AppPathsThenUninstallEntry(sWhere As String, sExpected As String)
+        Const sUninstall As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\TscTest"
+        Const sAppPaths As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\x.exe"
+        Try
+            Select Case sWhere
+                Case "AppPaths"
+                    Registry.LocalMachine.CreateSubKey(sAppPaths).SetValue("", """C:\Tools\x.exe""")
+                Case "DisplayIcon"
+                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayName", "Tsc Test")
+                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayIcon", """C:\Tools\x.exe"",0")
+                Case "InstallLocation"
+                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayName", "Tsc Test")
+                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayIcon", "C:\Tools\uninst.exe")
+                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("InstallLocation", "C:\Tools\")
+            End Select
+            Assert.Equal(sExpected, TsManager.AppPathFromRegistry("x.exe", "Tsc Test"))
+        Finally
+            Registry.LocalMachine.DeleteSubKeyTree(sAppPaths, False)
+            Registry.LocalMachine.DeleteSubKeyTree(sUninstall, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RunMe_InstalledProgramStartsWithoutAskingElseTheWebPageOnly()
+        ' Notepad++ found through App Paths: started at once, no question.
+        ClearLog()
+        Dim lsSeen As New List(Of String)
+        WithAppPath("notepad++.exe", "notepad", Sub() lsSeen = Answering("No", Sub() M.NotepadToolStripMenuItem.PerformClick()))
+        Assert.Empty(lsSeen)
+        Assert.True(WaitForLog("notepad", 5))
+        ' Audacity not found, web page only: the page goes to the browser and nothing is downloaded.
+        Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.AudacityToolStripMenuItem.PerformClick())
+        Assert.Contains("Cannot find the specified file", sErr)
+        Assert.DoesNotContain("Downloader_class", sErr)
+    End Sub
+#End Region
+End Class
