@@ -1,14 +1,20 @@
 #!/usr/bin/env bash
-# Builds every program, the Windows stand-ins and the tests, then runs all tests under Xvfb.
-set -euo pipefail
+# Builds every program, the Windows stand-ins and the tests, then runs all tests under Xvfb,
+# one test class a run, so that each class starts from a fresh program (TsManager's forms and
+# timers live for the whole run).
+set -uo pipefail
 cd "$(dirname "$0")"
-dotnet build tests/Tests.vbproj -nologo -v q
+dotnet build tests/Tests.vbproj -nologo -v q || exit 1
 export PATH="$PWD/stubs/commands:$PATH"
 export WINDOWS_COMMANDS_LOG="${WINDOWS_COMMANDS_LOG:-/tmp/windows-commands-tests.log}"
 RUNNER="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
-set +e
-xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow | tee /tmp/tests-output.txt
-rc=${PIPESTATUS[0]}
-sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/tests-output.txt | tail -1 |
-  awk '{ printf "%d passed, %d failed, %d skipped\n", $1-$2-$3-$4, $2+$3, $4 }'
-exit $rc
+: > /tmp/tests-output.txt
+classes=$(sed -n 's/^Public Class \([A-Za-z0-9]*Tests\)$/\1/p' tests/*.vb)
+for class in $classes; do
+  timeout 600 xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -noshadow -class "Tests.$class" 2>&1 |
+    tee -a /tmp/tests-output.txt | grep -v "^ *at "
+done
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/tests-output.txt |
+  awk -v runs="$(echo $classes | wc -w)" '{ t += $1; f += $2 + $3; s += $4; n++ }
+    END { if (n < runs) { f++; print runs - n " test class run(s) ended without a summary" }
+          printf "%d passed, %d failed, %d skipped\n", t - f - s, f, s; exit !(n > 0 && f == 0) }'

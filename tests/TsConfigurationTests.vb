@@ -3,6 +3,7 @@
 Imports Microsoft.Win32
 Imports Microsoft.Win32.TaskScheduler
 
+<Collection("TsManager")>
 Public Class TsConfigurationTests
     Implements IDisposable
     Private Const HKLM As String = "HKEY_LOCAL_MACHINE\"

@@ -2,6 +2,7 @@ Imports Microsoft.Win32
 
 ' TsManager's launchers, repair, information and third-party tools, activation and the program's
 ' own items (jobs J12-J15 and J27-J48 of tsmanager-jobs.md), each run from the real frmMain.
+<Collection("TsManager")>
 Public Class TsToolsTests
     Private ReadOnly M As TsManager.frmMain = MainForm()
 

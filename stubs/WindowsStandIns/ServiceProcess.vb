@@ -33,10 +33,25 @@ Namespace System.ServiceProcess
         End Sub
 
         Friend Shared Function OpenKey(sName As String, bWritable As Boolean) As RegistryKey
+            DropCachedKey(sName)
             Dim oKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\" & sName, bWritable)
             If oKey Is Nothing Then Throw New InvalidOperationException("Service " & sName & " was not found on computer '" & "." & "'.")
             Return oKey
         End Function
+
+        ''' <summary>Mono keeps each registry key that a process has read in memory for the life of the
+        ''' process. The cached copy of the service's key is dropped, so that what another process (the
+        ''' sc stand-in) changed is read here, and read again by the program's own registry calls.</summary>
+        Private Shared Sub DropCachedKey(sName As String)
+            Dim oType As Type = GetType(RegistryKey).Assembly.GetType("Microsoft.Win32.KeyHandler")
+            If oType Is Nothing Then Return
+            Dim oTable As Collections.Hashtable = oType.GetField("dir_to_handler", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            SyncLock oType
+                For Each sDir As String In oTable.Keys.Cast(Of String).ToList
+                    If sDir.ToLower.EndsWith("/services/" & sName.ToLower) Then oTable.Remove(sDir)
+                Next
+            End SyncLock
+        End Sub
 
         Public ReadOnly Property Status As ServiceControllerStatus
             Get
@@ -54,7 +69,7 @@ Namespace System.ServiceProcess
             End Get
         End Property
 
-        ' Status is read afresh each time, so there is nothing to refresh.
+        ' Status is read afresh (from the store) each time, so there is nothing to refresh.
         Public Sub Refresh()
         End Sub
 
