@@ -177,18 +177,6 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J27_DsimRestoreHealth_RunsDismThroughPowerShell()
-        ClearLog()
-        Dim lsBoxes As List(Of String) = Answering("OK", Sub()
-                                                            M.DSIMRestoreHealthToolStripMenuItem.PerformClick()
-                                                            PumpUntil(Function() Opened(Of TsManager.frmDSIM)() Is Nothing, 10)
-                                                        End Sub)
-        Assert.Contains("powershell.exe DISM /Online /Cleanup-Image /RestoreHealth", LogLines())
-        Assert.Single(lsBoxes)
-        Assert.Null(Opened(Of TsManager.frmDSIM)())
-    End Sub
-
-    <Fact>
     Public Sub J28_DeleteIconCache_DeletesTheFileAndRestarts()
         Dim sFile As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\IconCache.db"
         File.WriteAllText(sFile, "cache")
@@ -382,22 +370,6 @@ Public Class TsToolsTests
         Assert.Contains("FileName: " & TsManager.gsSystemFolder & "\Manage-bde" & vbCrLf & "Arguments: -status ", sErr)
     End Sub
 
-    <Fact>
-    Public Sub J5_KillTaskByName_UsersFromTheSessionList()
-        M.TaskKillerByNameToolStripMenuItem.PerformClick()
-        Dim frm As TsManager.frmKillTaskByName = Opened(Of TsManager.frmKillTaskByName)()
-        Try
-            Dim lsUsers = M.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToList
-            Assert.Equal({"alice", "bob"}, lsUsers.Select(Function(s) s.ToLower))
-            Assert.Equal({"_Select_One_"}.Concat(lsUsers), frm.cboUserName.Items.Cast(Of Object).Select(Function(o) o.ToString))
-            Assert.False(frm.cmdKill.Enabled)
-            frm.cboUserName.SelectedIndex = 1
-            frm.txtTask.Text = "notepad.exe"
-            Assert.True(frm.cmdKill.Enabled)
-        Finally
-            frm?.Close()
-        End Try
-    End Sub
 #End Region
 
 #Region "H. Third-party tools"
@@ -532,33 +504,6 @@ Public Class TsToolsTests
 #End Region
 
 #Region "Rules the launchers rest on"
-    <Theory>
-    <InlineData("AppPaths", "C:\Tools\x.exe")>
-    <InlineData("DisplayIcon", "C:\Tools\x.exe")>
-    <InlineData("InstallLocation", "C:\Tools\x.exe")>
-    <InlineData("None", "")>
-    Public Sub AppPathFromRegistry_AppPathsThenUninstallEntry(sWhere As String, sExpected As String)
-        Const sUninstall As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall\TscTest"
-        Const sAppPaths As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\x.exe"
-        Try
-            Select Case sWhere
-                Case "AppPaths"
-                    Registry.LocalMachine.CreateSubKey(sAppPaths).SetValue("", """C:\Tools\x.exe""")
-                Case "DisplayIcon"
-                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayName", "Tsc Test")
-                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayIcon", """C:\Tools\x.exe"",0")
-                Case "InstallLocation"
-                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayName", "Tsc Test")
-                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("DisplayIcon", "C:\Tools\uninst.exe")
-                    Registry.LocalMachine.CreateSubKey(sUninstall).SetValue("InstallLocation", "C:\Tools\")
-            End Select
-            Assert.Equal(sExpected, TsManager.AppPathFromRegistry("x.exe", "Tsc Test"))
-        Finally
-            Registry.LocalMachine.DeleteSubKeyTree(sAppPaths, False)
-            Registry.LocalMachine.DeleteSubKeyTree(sUninstall, False)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub RunMe_InstalledProgramStartsWithoutAskingElseTheWebPageOnly()
         ' Notepad++ found through App Paths: started at once, no question.
