@@ -196,6 +196,13 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
+    Public Sub J28_FixWindowsIcons_ClearsTheIconCache()
+        ClearLog()
+        M.FixWindowsIconxToolStripMenuItem.PerformClick()
+        Assert.Contains("ie4uinit.exe -ClearIconCache", LogLines())
+    End Sub
+
+    <Fact>
     Public Sub J29_FlushDnsAndMtuForm()
         ClearLog()
         Assert.Single(Answering("OK", Sub() M.FlushDNSToolStripMenuItem.PerformClick()))

@@ -383,7 +383,7 @@ Partial Public Class frmMain
         Process.Start("https://tm.login.trendmicro.com/simplesaml/saml2/idp/SSOService.php?wkey=wfbss-nabu/")
     End Sub
 
-    Private Sub FixWindowsIconxToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
+    Private Sub FixWindowsIconxToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles FixWindowsIconxToolStripMenuItem.Click
 
         Try
             Cursor = Cursors.WaitCursor
