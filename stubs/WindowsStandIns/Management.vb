@@ -74,11 +74,15 @@ Namespace System.Management
                 Case "win32_process"
                     For Each p As Process In Process.GetProcesses
                         Dim sCmd As String = ""
+                        Dim iParent As UInteger = 0
                         Try
                             sCmd = File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(ControlChars.NullChar, " ").Trim
+                            ' /proc/PID/stat: "pid (name) state ppid ..."
+                            Dim sStat As String = File.ReadAllText("/proc/" & p.Id & "/stat")
+                            iParent = CUInt(sStat.Substring(sStat.LastIndexOf(")"c) + 2).Split(" "c)(1))
                         Catch ex As Exception
                         End Try
-                        Yield Row("ProcessId", CUInt(p.Id), "Name", p.ProcessName, "CommandLine", sCmd)
+                        Yield Row("ProcessId", CUInt(p.Id), "ParentProcessId", iParent, "Name", p.ProcessName, "CommandLine", sCmd)
                     Next
                 Case "win32_perfformatteddata_perfproc_process"
                     ' Processor use since the previous query (or since the process started),
