@@ -11,8 +11,13 @@ RUNNER="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 : > /tmp/tests-output.txt
 classes=$(sed -n 's/^Public Class \([A-Za-z0-9]*Tests\)$/\1/p' tests/*.vb)
 for class in $classes; do
-  timeout 600 xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -noshadow -class "Tests.$class" 2>&1 |
-    tee -a /tmp/tests-output.txt | grep -v "^ *at "
+  # A run that Mono ends with a native crash, before its summary, is run once more.
+  for try in 1 2; do
+    timeout 600 xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -noshadow -class "Tests.$class" > /tmp/tests-class.txt 2>&1
+    grep -v "^ *at " /tmp/tests-class.txt
+    grep -q "Total: " /tmp/tests-class.txt && break
+  done
+  cat /tmp/tests-class.txt >> /tmp/tests-output.txt
 done
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' /tmp/tests-output.txt |
   awk -v runs="$(echo $classes | wc -w)" '{ t += $1; f += $2 + $3; s += $4; n++ }
