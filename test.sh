@@ -4,6 +4,8 @@
 # timers live for the whole run).
 set -uo pipefail
 cd "$(dirname "$0")"
+# One virtual display for all the runs, where no display is at hand.
+[ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$(basename "$0")" "$@"
 dotnet build tests/Tests.vbproj -nologo -v q || exit 1
 export PATH="$PWD/stubs/commands:$PATH"
 export WINDOWS_COMMANDS_LOG="${WINDOWS_COMMANDS_LOG:-/tmp/windows-commands-tests.log}"
@@ -13,7 +15,7 @@ classes=$(sed -n 's/^Public Class \([A-Za-z0-9]*Tests\)$/\1/p' tests/*.vb)
 for class in $classes; do
   # A run that Mono ends with a native crash, before its summary, is run once more.
   for try in 1 2; do
-    timeout 600 xvfb-run -a mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -noshadow -class "Tests.$class" > /tmp/tests-class.txt 2>&1
+    timeout 600 mono "$RUNNER" tests/bin/Debug/net48/Tests.dll -noshadow -class "Tests.$class" > /tmp/tests-class.txt 2>&1
     grep -v "^ *at " /tmp/tests-class.txt
     grep -q "Total: " /tmp/tests-class.txt && break
   done
