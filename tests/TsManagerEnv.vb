@@ -76,9 +76,9 @@ Public Module TsManagerEnv
         Return lsSeen
     End Function
 
-    ''' <summary>What TsManager's WriteToErrorLog has written so far.</summary>
-    Public Function ErrorLogText() As String
-        Return If(File.Exists(TsManager.sErrorLogFile), File.ReadAllText(TsManager.sErrorLogFile), "")
+    ''' <summary>What TsManager's WriteToErrorLog has written so far, from character iFrom on.</summary>
+    Public Function ErrorLogText(Optional iFrom As Integer = 0) As String
+        Return If(File.Exists(TsManager.sErrorLogFile), File.ReadAllText(TsManager.sErrorLogFile), "").Substring(iFrom)
     End Function
 
     Public Function AllControls(c As Control) As List(Of Control)

@@ -20,10 +20,6 @@ Public Class TsSessionsTests
         Return frm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = sUser)
     End Function
 
-    Private Shared Function NewErrors(iFrom As Integer) As String
-        Return ErrorLogText().Substring(iFrom)
-    End Function
-
     ' J1: the list, its count, a selection by state and the memory column.
     <Fact>
     Public Sub J1_SessionListShowsUserSessions()
@@ -87,7 +83,7 @@ Public Class TsSessionsTests
             Assert.Empty(frm.ListView1.Items)
             Assert.Equal("List Count: 0", frm.lblListCount.Text)
             Assert.True(frm.TimerRefresh.Enabled)
-            Assert.DoesNotContain("LoadList", NewErrors(iLog))
+            Assert.DoesNotContain("LoadList", ErrorLogText(iLog))
         Finally
             RestoreSessions()
         End Try
@@ -200,7 +196,7 @@ Public Class TsSessionsTests
             frmKill.txtTask.Text = "notepad.exe"
             Assert.True(frmKill.cmdKill.Enabled)
             frmKill.cmdKill.PerformClick()
-            Assert.Contains("taskkill.exe" & vbCrLf & "Arguments: /F /T /IM ""notepad.exe"" /FI ""USERNAME eq BOB""", NewErrors(iLog))
+            Assert.Contains("taskkill.exe" & vbCrLf & "Arguments: /F /T /IM ""notepad.exe"" /FI ""USERNAME eq BOB""", ErrorLogText(iLog))
         Finally
             frmKill.Close()
         End Try
@@ -215,7 +211,7 @@ Public Class TsSessionsTests
         frm.ToolStripMenuItem14.PerformClick()
         frm.ToolStripMenuItem16.PerformClick()
         frm.ToolStripMenuItem29.PerformClick()
-        Dim sErrors As String = NewErrors(iLog)
+        Dim sErrors As String = ErrorLogText(iLog)
         Assert.Contains("\mmc.exe tsadmin.msc", sErrors)
         Assert.Contains(If(Environment.OSVersion.Version.Major > 5, "\mmc.exe tsconfig.msc", "\mmc.exe tscc.msc /s"), sErrors)
         Assert.Contains("\licmgr.exe", sErrors)
@@ -224,9 +220,9 @@ Public Class TsSessionsTests
         frm.RemoteDesktopLogonToolStripMenuItem.PerformClick()
         Dim frmMode = TsManager.My.MyProject.Forms.frmChangeUserMode
         Try
-            Assert.True(PumpUntil(Function() frmMode.lblExecute.Text = "Not Supported" AndAlso NewErrors(iLog).Contains("\CHANGE.EXE"), 4))
+            Assert.True(PumpUntil(Function() frmMode.lblExecute.Text = "Not Supported" AndAlso ErrorLogText(iLog).Contains("\CHANGE.EXE"), 4))
             Assert.False(frmMode.cmdInstall.Enabled)
-            Assert.Contains("\change.exe" & vbCrLf & "Arguments:  user /query", NewErrors(iLog))
+            Assert.Contains("\change.exe" & vbCrLf & "Arguments:  user /query", ErrorLogText(iLog))
         Finally
             frmMode.Close()
             TsManager.My.MyProject.Forms.frmRemoteDesktopLogon.Close()
@@ -246,10 +242,6 @@ End Class
 
 <Collection("TsManager")>
 Public Class TsPowerTests
-    Private Shared Function NewErrors(iFrom As Integer) As String
-        Return ErrorLogText().Substring(iFrom)
-    End Function
-
     ''' <summary>Clicks a PictureBox "button" as a mouse click does (it has no PerformClick).</summary>
     Private Shared Sub ClickPicture(pic As PictureBox)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {EventArgs.Empty})
@@ -415,7 +407,7 @@ Public Class TsPowerTests
                     frmSchedule.cmdCreateScheduledTask.PerformClick()
                     frmSchedule.Close()
                 End Sub)
-        Dim sErrors As String = NewErrors(iLog)
+        Dim sErrors As String = ErrorLogText(iLog)
         Assert.Equal(Now.Date.AddDays(1).AddHours(2), dWhen)
         Assert.Contains("/Create  /RU ""NT AUTHORITY\SYSTEM""  /SC Once /RL HIGHEST /F /TN Zaldatia\Scheduled_Restart_Or_ShutDown /ST 02:00", sErrors)
         Assert.Contains("/tr ""\shutdown.exe /r /f /m " & Environment.MachineName & " /t 30 /c \""Scheduled from TsManager\"" /d p:0:0 """, sErrors)
@@ -423,7 +415,7 @@ Public Class TsPowerTests
         iLog = ErrorLogText().Length
         ' "Failed to Delete the Task" (Mono draws a message box's text itself).
         Assert.Single(Answering("OK", Sub() frm.DeleteScheduledTaskToolStripMenuItem.PerformClick()))
-        Assert.Contains("/Delete /F /TN Zaldatia\Scheduled_Restart_Or_ShutDown", NewErrors(iLog))
+        Assert.Contains("/Delete /F /TN Zaldatia\Scheduled_Restart_Or_ShutDown", ErrorLogText(iLog))
     End Sub
 
     ' J10: Start TsManager Automatically registers the logon task and the Computer menu turns
@@ -445,7 +437,7 @@ Public Class TsPowerTests
 
             Dim iLog As Integer = ErrorLogText().Length
             frm.RemoveAutoStartTaskToolStripMenuItem.PerformClick()
-            Assert.Contains("/Delete /F /TN TsManager_AutoStart", NewErrors(iLog))
+            Assert.Contains("/Delete /F /TN TsManager_AutoStart", ErrorLogText(iLog))
         Finally
             File.Delete(sTaskFile)
         End Try
@@ -465,7 +457,7 @@ Public Class TsPowerTests
         Assert.Contains("oWS.CreateShortcut(""" & Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\TsManager.lnk"")", sText)
         Assert.Contains("oLink.TargetPath = """ & BinFolder.TrimEnd("/"c) & "\TsManager.exe""", sText)
         Assert.Contains("oLink.HotKey = ""Ctrl+Alt+F3""", sText)
-        Assert.Contains("CreateDesktopShortcut", NewErrors(iLog))
+        Assert.Contains("CreateDesktopShortcut", ErrorLogText(iLog))
         File.Delete(sScript)
     End Sub
 End Class
