@@ -532,6 +532,11 @@ Public Class TsConfigurationTests
         OnModal(action, Sub(frm)
                             If TypeOf frm Is T Then
                                 If oDone.Add(frm) Then frm.BeginInvoke(Sub()
+                                                                           ' Posted again by the next tick.
+                                                                           If InsideDoEvents() Then
+                                                                               oDone.Remove(frm)
+                                                                               Return
+                                                                           End If
                                                                            Try
                                                                                handler(DirectCast(frm, T))
                                                                            Catch ex As Exception

@@ -36,12 +36,13 @@ Public Module TsManagerEnv
     End Sub
 
     ''' <summary>Runs the action; each modal form that it opens (a message box, an input box or one of
-    ''' the program's dialogs) is handed to the handler, which must close it.</summary>
+    ''' the program's dialogs) is handed to the handler, which must close it. The handler runs only
+    ''' from the dialog's own modal loop (see InsideDoEvents).</summary>
     Public Sub OnModal(action As Action, handler As Action(Of Form))
         Dim tmr As New Timer With {.Interval = 150}
         Dim bBusy As Boolean = False
         AddHandler tmr.Tick, Sub()
-                                 If bBusy Then Return
+                                 If bBusy OrElse InsideDoEvents() Then Return
                                  bBusy = True
                                  Try
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -59,6 +60,20 @@ Public Module TsManagerEnv
             tmr.Dispose()
         End Try
     End Sub
+
+    ''' <summary>True when this runs inside a DoEvents called below the innermost modal loop, as in
+    ''' frmMain's clock tick each second. Under Mono a modal form that disposes itself as it closes
+    ''' (frmHideADrive) ends its loop only on the quit message that its disposal posts, and a DoEvents
+    ''' takes that message off the queue: closed there, the dialog's loop would never end.</summary>
+    Public Function InsideDoEvents() As Boolean
+        For Each oFrame As StackFrame In New StackTrace().GetFrames()
+            Select Case oFrame.GetMethod()?.Name
+                Case "DoEvents" : Return True
+                Case "RunLoop" : Return False
+            End Select
+        Next
+        Return False
+    End Function
 
     ''' <summary>Runs the action and answers each message box or input box that it opens by clicking the
     ''' button with the given text, after typing sInput into its text box if given. Returns the title
