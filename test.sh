@@ -7,7 +7,9 @@ cd "$(dirname "$0")"
 # One virtual display for all the runs, where no display is at hand.
 [ -n "${DISPLAY:-}" ] || exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$(basename "$0")" "$@"
 dotnet build tests/Tests.vbproj -nologo -v q || exit 1
-export PATH="$PWD/stubs/commands:$PATH"
+export PATH="$PWD/stubs/commands:$PATH" WINDIR="$PWD/stubs/Windows"
+# The processor and BIOS keys that Windows keeps in its registry, laid from this machine.
+mono stubs/WindowsStandIns/bin/Debug/net48/WindowsStandIns.exe hardware || exit 1
 export WINDOWS_COMMANDS_LOG="${WINDOWS_COMMANDS_LOG:-/tmp/windows-commands-tests.log}"
 RUNNER="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 : > /tmp/tests-output.txt

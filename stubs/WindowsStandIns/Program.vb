@@ -1,6 +1,9 @@
 ' Stands in for the Windows commands whose effect the programs read back: sc (service start
-' type in the registry, service running state) and schtasks (the task store of the Task
-' Scheduler stand-in). stubs/commands/_windows_command runs this as: WindowsStandIns.exe sc|schtasks ARGS...
+' type in the registry, service running state), schtasks (the task store of the Task
+' Scheduler stand-in) and query user (the sessions of the Cassia stand-in).
+' stubs/commands/_windows_command runs this as: WindowsStandIns.exe sc|schtasks|query ARGS...
+' "WindowsStandIns.exe hardware" lays the processor and BIOS keys that Windows keeps in its
+' registry, from this machine.
 Imports System.IO
 Imports Microsoft.Win32
 Imports Microsoft.Win32.TaskScheduler
@@ -13,6 +16,8 @@ Module Program
             Select Case args(0).ToLowerInvariant
                 Case "sc" : Return Sc(args.Skip(1).ToArray)
                 Case "schtasks" : Return SchTasks(args.Skip(1).ToArray)
+                Case "query" : Return Query(args.Skip(1).ToArray)
+                Case "hardware" : Return Hardware()
             End Select
         Catch ex As Exception
             Return 1
@@ -82,6 +87,73 @@ Module Program
         ElseIf oSwitches.ContainsKey("Query") AndAlso sName <> "" Then
             If Not File.Exists(TaskStore.FileOf(sName)) Then Return 1
         End If
+        Return 0
+    End Function
+
+    ' query user: one row a session that has a user, at Windows' fixed columns, CRLF line ends.
+    Private Function Query(args As String()) As Integer
+        If args.Length = 0 OrElse args(0).ToLowerInvariant <> "user" Then Return 1
+        Dim oOut As New Text.StringBuilder(" USERNAME              SESSIONNAME        ID  STATE   IDLE TIME  LOGON TIME" & vbCrLf)
+        For Each oSession As Cassia.ITerminalServicesSession In New Cassia.TerminalServicesManager().GetRemoteServer("").GetSessions()
+            If oSession.UserName = "" Then Continue For
+            Dim oIdle As TimeSpan = oSession.IdleTime
+            Dim sIdle As String = If(oIdle.TotalMinutes < 1, ".", If(oIdle.Days > 0, oIdle.Days & "+", "") &
+                                     If(oIdle.TotalHours >= 1, oIdle.Hours & ":" & oIdle.Minutes.ToString("00"), CStr(oIdle.Minutes)))
+            Dim sLogon As String = If(oSession.LoginTime Is Nothing, "", oSession.LoginTime.Value.ToString("M/d/yyyy h:mm tt", Globalization.CultureInfo.InvariantCulture))
+            oOut.Append(" " & oSession.UserName.PadRight(22) & oSession.WindowStationName.PadRight(17) & CStr(oSession.SessionId).PadLeft(4) & "  " &
+                        If(oSession.ConnectionState = Cassia.ConnectionState.Active, "Active", "Disc").PadRight(6) & sIdle.PadLeft(11) & "  " & sLogon & vbCrLf)
+        Next
+        Console.Out.Write(oOut.ToString)
+        Return 0
+    End Function
+
+    ' HARDWARE\DESCRIPTION\System: CentralProcessor\N for each processor of /proc/cpuinfo, and BIOS
+    ' from /sys/class/dmi/id where present. Mono's value names are case-sensitive: ~MHz is written
+    ' as TsManager reads it, ~mhz.
+    Private Function Hardware() As Integer
+        Dim oProcessors As New List(Of Dictionary(Of String, String))
+        For Each sLine As String In File.ReadAllLines("/proc/cpuinfo")
+            Dim iColon As Integer = sLine.IndexOf(":"c)
+            If iColon < 0 Then Continue For
+            Dim sName As String = sLine.Substring(0, iColon).Trim
+            If sName = "processor" OrElse oProcessors.Count = 0 Then oProcessors.Add(New Dictionary(Of String, String))
+            oProcessors.Last()(sName) = sLine.Substring(iColon + 1).Trim
+        Next
+        Registry.LocalMachine.DeleteSubKeyTree("HARDWARE\DESCRIPTION\System\CentralProcessor", False)
+        For i As Integer = 0 To oProcessors.Count - 1
+            Dim oCpu As Dictionary(Of String, String) = oProcessors(i)
+            Dim Field As Func(Of String, String) = Function(sName) If(oCpu.ContainsKey(sName), oCpu(sName), "")
+            ' Arm has no "model name": its board or its implementer and part name it instead.
+            Dim sNameString As String = {"model name", "Model", "Hardware", "cpu model", "uarch"}.Select(Field).FirstOrDefault(Function(s) s <> "")
+            Dim sArm As String = String.Join(" ", From sName In {"CPU implementer", "CPU architecture", "CPU variant", "CPU part", "CPU revision"} Where Field(sName) <> "" Select sName & " " & Field(sName))
+            If sNameString Is Nothing Then sNameString = If(sArm <> "", sArm, "Processor " & i)
+            Dim sIdentifier As String = sNameString
+            If Field("cpu family") <> "" Then
+                sIdentifier = If(Field("vendor_id") = "GenuineIntel", "Intel64", If(Field("vendor_id") = "AuthenticAMD", "AMD64", Field("vendor_id"))) &
+                              " Family " & Field("cpu family") & " Model " & Field("model") & " Stepping " & Field("stepping")
+            ElseIf Field("CPU architecture") <> "" Then
+                sIdentifier = "ARMv" & Field("CPU architecture") & " Family " & Field("CPU architecture") & " Model " & Field("CPU part").Replace("0x", "").ToUpperInvariant & " Revision " & Field("CPU revision")
+            End If
+            Dim dMhz As Double = 0
+            Dim sMaxFreq As String = "/sys/devices/system/cpu/cpu" & i & "/cpufreq/cpuinfo_max_freq"
+            If Field("cpu MHz") <> "" Then
+                dMhz = Double.Parse(Field("cpu MHz"), Globalization.CultureInfo.InvariantCulture)
+            ElseIf File.Exists(sMaxFreq) Then
+                dMhz = Double.Parse(File.ReadAllText(sMaxFreq).Trim, Globalization.CultureInfo.InvariantCulture) / 1000
+            End If
+            Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\" & i)
+                oKey.SetValue("ProcessorNameString", sNameString)
+                oKey.SetValue("Identifier", sIdentifier)
+                oKey.SetValue("~mhz", CInt(Math.Round(dMhz)), RegistryValueKind.DWord)
+                oKey.Flush()
+            End Using
+        Next
+        Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey("HARDWARE\DESCRIPTION\System\BIOS")
+            For Each sPair As String() In {({"SystemProductName", "product_name"}), ({"SystemManufacturer", "sys_vendor"})}
+                If File.Exists("/sys/class/dmi/id/" & sPair(1)) Then oKey.SetValue(sPair(0), File.ReadAllText("/sys/class/dmi/id/" & sPair(1)).Trim)
+            Next
+            oKey.Flush()
+        End Using
         Return 0
     End Function
 End Module
