@@ -102,6 +102,45 @@ Public Class TsFormsAndHandlersTests
         End Try
     End Sub
 
+    ''' <summary> Edit of an entry whose account no longer exists, answered No: the entry stays, the
+    ''' edit form is not shown, and the list is still usable. </summary>
+    <Fact>
+    Public Sub HideUsers_NoForAMissingAccountKeepsTheEntryAndTheList()
+        Const sGone As String = "tsd-gone-user"
+        Registry.SetValue("HKEY_LOCAL_MACHINE\" & msUserListKey, sGone, 0, RegistryValueKind.DWord)
+        Dim iLog As Integer = ErrorLogText().Length
+        Dim iStep As Integer = 0
+        Dim bClosed As Boolean = False
+        Try
+            OnModal(Sub() MainForm().ShowOrHideUsersFromLoginScreenToolStripMenuItem.PerformClick(),
+                    Sub(f)
+                        Dim oList = TryCast(f, TsManager.frmHideUsers)
+                        If oList IsNot Nothing AndAlso iStep = 0 Then
+                            iStep = 1
+                            oList.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = sGone).Selected = True
+                            oList.BeginInvoke(Sub() oList.cmdEdit.PerformClick())
+                        ElseIf oList Is Nothing AndAlso iStep = 1 Then
+                            iStep = 2
+                            oList = Application.OpenForms.OfType(Of TsManager.frmHideUsers).First
+                            AllControls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
+                            ' Once the edit has returned, the list's Close must close it (else it is ended here).
+                            oList.BeginInvoke(Sub()
+                                                  AddHandler oList.FormClosing, Sub() bClosed = True
+                                                  oList.cmdClose.PerformClick()
+                                                  If Not bClosed Then oList.Dispose()
+                                              End Sub)
+                        End If
+                    End Sub)
+            Assert.True(bClosed)
+            Assert.Equal(0, Registry.GetValue("HKEY_LOCAL_MACHINE\" & msUserListKey, sGone, Nothing))
+            Assert.DoesNotContain("frmHideUsersEdit", ErrorLogText(iLog))
+        Finally
+            Using oKey As RegistryKey = Registry.LocalMachine.OpenSubKey(msUserListKey, True)
+                oKey.DeleteValue(sGone, False)
+            End Using
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AppDPI_AddsAnEntry_ThenRemovesIt()
         Const sPath As String = "/tmp/tsd-dpi/app.exe"
@@ -198,24 +237,14 @@ Public Class TsFormsAndHandlersTests
         Assert.True(bSeen)
     End Sub
 
-    ''' <summary> Ts2 opens frmMain2; its timers show the time and the users "query user" lists, each
-    ''' at its own columns (the whole-line split). query.exe is a script beside a scratch system folder. </summary>
+    ''' <summary> Ts2 opens frmMain2; its timers show the time and the users that "query user" (the
+    ''' stand-in in the Windows folder) lists from the sessions file, each at its own columns. </summary>
     <Fact>
     Public Sub Ts2_ShowsTheTimeAndTheUsersOfQueryUser()
-        Dim sOldSystem As String = TsManager.gsSystemFolder
-        Dim sSystem As String = "/tmp/tsd-system"
-        ' Mono turns the backslash of gsSystemFolder & "\query.exe" into a slash.
-        Dim sQuery As String = sSystem & "/query.exe"
-        Dim sLogon As String = "12/15/2026 9:00 AM"
-        Dim sOutput As String = String.Join(vbCrLf,
-            " USERNAME              SESSIONNAME        ID  STATE   IDLE TIME  LOGON TIME",
-            ">alice".PadRight(23) & "rdp-tcp#1".PadRight(19) & "2".PadLeft(4) & "Active".PadRight(8) & ".".PadLeft(10) & " " & sLogon,
-            " bob".PadRight(23) & "".PadRight(19) & "3".PadLeft(4) & "Disc".PadRight(8) & "5".PadLeft(10) & " " & sLogon) & vbCrLf
-        File.WriteAllText(sSystem & "-query.txt", sOutput)
-        WriteScript(sQuery, "cat '" & sSystem & "-query.txt'")
+        Dim sLogon As String = Now.AddMinutes(-5).ToString("M/d/yyyy h:mm tt", Globalization.CultureInfo.InvariantCulture)
+        WriteSessions(Session(2, "alice", "Active"), Session(3, "bob", "Disconnected"))
         Dim oTs2 As TsManager.frmMain2 = Nothing
         Try
-            TsManager.gsSystemFolder = sSystem
             MainForm().Ts2ToolStripMenuItem.PerformClick()
             oTs2 = OpenForm(Of TsManager.frmMain2)()
             Assert.NotNull(oTs2)
@@ -223,16 +252,13 @@ Public Class TsFormsAndHandlersTests
             oTs2.TimerRefreshList.Interval = 300
             Assert.True(PumpUntil(Function() oTs2.ListView1.Items.Count = 2 AndAlso oTs2.lblTime.Text <> "0000-00-00 00:00:00", 5))
             Dim asRows = oTs2.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList
-            Assert.Contains(">alice|rdp-tcp#1|2|Active|.|" & sLogon, asRows)
+            Assert.Contains("alice||2|Active|5|" & sLogon, asRows)
             Assert.Contains("bob||3|Disc|5|" & sLogon, asRows)
             Assert.Equal("Users: 2", oTs2.lblUsers.Text)
             Assert.Equal("List Count: 2", oTs2.lblList.Text)
             Assert.True(Date.TryParse(oTs2.lblTime.Text, Nothing))
         Finally
             If oTs2 IsNot Nothing Then oTs2.Close()
-            TsManager.gsSystemFolder = sOldSystem
-            Directory.Delete(sSystem, True)
-            File.Delete(sSystem & "-query.txt")
         End Try
     End Sub
 
@@ -248,9 +274,9 @@ Public Class TsFormsAndHandlersTests
 
     <Fact>
     Public Sub CreateLocalUser_OpensLocalUsersAndGroups()
-        Dim iBefore As Integer = ErrorLogText().Length
+        ClearLog()
         MainForm().CreateLocalUserToolStripMenuItem.PerformClick()
-        Assert.Contains("mmc.exe lusrmgr.msc", ErrorLogText().Substring(iBefore))
+        Assert.True(WaitForLog("mmc.exe lusrmgr.msc", 5))
     End Sub
 
     <Fact>
@@ -364,9 +390,9 @@ Public Class TsFormsAndHandlersTests
     Public Sub RenameAndRemoveFromDomain_OpenTheComputerNamePage()
         Dim frm As TsManager.frmMain = MainForm()
         For Each oItem As ToolStripMenuItem In {frm.RenameComputerToolStripMenuItem, frm.RemoveFromDomainToolStripMenuItem}
-            Dim iBefore As Integer = ErrorLogText().Length
+            ClearLog()
             oItem.PerformClick()
-            Assert.Contains("SystemPropertiesComputerName.exe", ErrorLogText().Substring(iBefore))
+            Assert.True(WaitForLog("SystemPropertiesComputerName.exe", 5), oItem.Name)
         Next
     End Sub
 
@@ -488,12 +514,6 @@ Public Class TsFormsAndHandlersTests
         For Each oItem As ListViewItem In frm.ListView1.Items
             oItem.Selected = (oItem.Text = sId)
         Next
-    End Sub
-
-    Private Sub WriteScript(sFile As String, sBody As String)
-        Directory.CreateDirectory(Path.GetDirectoryName(sFile))
-        File.WriteAllText(sFile, "#!/bin/sh" & vbLf & sBody & vbLf)
-        Process.Start("chmod", "+x """ & sFile & """").WaitForExit()
     End Sub
 
     ''' <summary> The first key of the path that does not exist yet (deleted when cleaning up), or Nothing. </summary>

@@ -96,6 +96,13 @@ Public Module TsManagerEnv
         Return If(File.Exists(TsManager.sErrorLogFile), File.ReadAllText(TsManager.sErrorLogFile), "").Substring(iFrom)
     End Function
 
+    ''' <summary>Writes an executable shell script (a scratch stand-in for one test).</summary>
+    Public Sub WriteScript(sFile As String, sBody As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(sFile))
+        File.WriteAllText(sFile, "#!/bin/sh" & vbLf & sBody & vbLf)
+        Process.Start("chmod", "+x """ & sFile & """").WaitForExit()
+    End Sub
+
     Public Function AllControls(c As Control) As List(Of Control)
         Dim l As New List(Of Control)
         For Each child As Control In c.Controls

@@ -207,20 +207,20 @@ Public Class TsSessionsTests
     <Fact>
     Public Sub J6_TerminalServerAdministration()
         Dim frm = MainForm()
-        Dim iLog As Integer = ErrorLogText().Length
+        ClearLog()
         frm.ToolStripMenuItem14.PerformClick()
         frm.ToolStripMenuItem16.PerformClick()
         frm.ToolStripMenuItem29.PerformClick()
-        Dim sErrors As String = ErrorLogText(iLog)
-        Assert.Contains("\mmc.exe tsadmin.msc", sErrors)
-        Assert.Contains(If(Environment.OSVersion.Version.Major > 5, "\mmc.exe tsconfig.msc", "\mmc.exe tscc.msc /s"), sErrors)
-        Assert.Contains("\licmgr.exe", sErrors)
+        Assert.True(WaitForLog("mmc.exe tsadmin.msc", 5))
+        Assert.True(WaitForLog(If(Environment.OSVersion.Version.Major > 5, "mmc.exe tsconfig.msc", "mmc.exe tscc.msc /s"), 5))
+        Assert.True(WaitForLog("licmgr.exe", 5))
+        Dim iLog As Integer = ErrorLogText().Length
 
         frm.SetUserModeToINSTALLToolStripMenuItem.PerformClick()
         frm.RemoteDesktopLogonToolStripMenuItem.PerformClick()
         Dim frmMode = TsManager.My.MyProject.Forms.frmChangeUserMode
         Try
-            Assert.True(PumpUntil(Function() frmMode.lblExecute.Text = "Not Supported" AndAlso ErrorLogText(iLog).Contains("\CHANGE.EXE"), 4))
+            Assert.True(PumpUntil(Function() frmMode.lblExecute.Text = "Not Supported" AndAlso LogLines().Contains("CHANGE.EXE LOGON /Query"), 4))
             Assert.False(frmMode.cmdInstall.Enabled)
             Assert.Contains("\change.exe" & vbCrLf & "Arguments:  user /query", ErrorLogText(iLog))
         Finally
@@ -451,13 +451,13 @@ Public Class TsPowerTests
         Dim frm = MainForm()
         Dim sScript As String = Path.Combine(Path.GetTempPath, "CreateMyIcon.vbs")
         File.Delete(sScript)
-        Dim iLog As Integer = ErrorLogText().Length
+        ClearLog()
         frm.CreateDesktopIconToolStripMenuItem.PerformClick()
         Dim sText As String = File.ReadAllText(sScript)
         Assert.Contains("oWS.CreateShortcut(""" & Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) & "\TsManager.lnk"")", sText)
         Assert.Contains("oLink.TargetPath = """ & BinFolder.TrimEnd("/"c) & "\TsManager.exe""", sText)
         Assert.Contains("oLink.HotKey = ""Ctrl+Alt+F3""", sText)
-        Assert.Contains("CreateDesktopShortcut", ErrorLogText(iLog))
+        Assert.True(WaitForLog("cscript.exe " & sScript, 5))
         File.Delete(sScript)
     End Sub
 End Class

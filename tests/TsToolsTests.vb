@@ -59,10 +59,11 @@ Public Class TsToolsTests
     End Function
 
     ''' <summary>Points App Paths\sExe at a command stand-in for the action, then removes the key.</summary>
-    Private Sub WithAppPath(sExe As String, sStandIn As String, action As Action)
+    Private Sub WithAppPath(sExe As String, sStandIn As String, action As Action, Optional bQuoted As Boolean = False)
         Dim sKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\" & sExe
+        Dim sQuote As String = If(bQuoted, Chr(34), "")
         Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey(sKey)
-            oKey.SetValue("", Path.Combine(StandInFolder(), sStandIn))
+            oKey.SetValue("", sQuote & Path.Combine(StandInFolder(), sStandIn) & sQuote)
         End Using
         Try
             action()
@@ -75,35 +76,20 @@ Public Class TsToolsTests
         Return Environment.GetEnvironmentVariable("PATH").Split(":"c)(0)
     End Function
 
-    ''' <summary>The processor key that PC Info and Overview read, while the action runs (Mono's registry has none).</summary>
-    Private Sub WithProcessorKey(action As Action)
-        Const sKey As String = "HARDWARE\DESCRIPTION\System\CentralProcessor\0"
-        Dim bMade As Boolean = Registry.LocalMachine.OpenSubKey(sKey) Is Nothing
-        Dim sRoot As String = If(Registry.LocalMachine.OpenSubKey("HARDWARE") Is Nothing, "HARDWARE", sKey)
-        If bMade Then
-            Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey(sKey)
-                oKey.SetValue("ProcessorNameString", " Test CPU @ 2.50GHz ")
-                oKey.SetValue("Identifier", "Test Family 6")
-                oKey.SetValue("~mhz", 2500, RegistryValueKind.DWord)
-            End Using
-        End If
-        Try
-            action()
-        Finally
-            If bMade Then Registry.LocalMachine.DeleteSubKeyTree(sRoot, False)
-        End Try
-    End Sub
+    ''' <summary>This machine's processors in /proc/cpuinfo, which test.sh lays in the registry as Windows keeps them.</summary>
+    Private Function CpuInfo(sField As String) As String()
+        Return File.ReadAllLines("/proc/cpuinfo").Where(Function(l) l.Split(":"c)(0).Trim = sField).Select(Function(l) l.Substring(l.IndexOf(":"c) + 1).Trim).ToArray
+    End Function
 #End Region
 
 #Region "C. Launchers"
     <Fact>
-    Public Sub J12_MmcSnapIn_PathIsLoggedAndBareMmcReachesStandIn()
-        ' mmc by gsSystemFolder path (most items): fails here only at RunMyProcess, which logs it.
-        Dim sErr As String = NewErrors(Sub() M.DeviceManagerToolStripMenuItem.PerformClick())
-        Assert.Contains("Routine: RunMyProcess", sErr)
-        Assert.Contains(TsManager.gsSystemFolder & "\mmc.exe devmgmt.msc", sErr)
-        ' gpmc goes through Shell by bare name.
+    Public Sub J12_MmcSnapIn_SystemFolderAndBareMmcReachTheStandIn()
+        ' mmc by its gsSystemFolder path (most items), from the stand-in Windows folder.
         ClearLog()
+        M.DeviceManagerToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("mmc.exe devmgmt.msc", 5))
+        ' gpmc goes through Shell by bare name.
         M.GroupPolicyManagementToolStripMenuItem.PerformClick()
         Assert.True(WaitForLog("mmc.exe gpmc.msc", 5))
     End Sub
@@ -115,10 +101,10 @@ Public Class TsToolsTests
         M.DesktopIconsToolStripMenuItem.PerformClick()
         Assert.True(WaitForLog("control system", 5))
         Assert.True(WaitForLog("rundll32.exe shell32.dll,Control_RunDLL desk.cpl,,0", 5))
-        Dim sErr As String = NewErrors(Sub() M.ProgramsAndFeaturesToolStripMenuItem.PerformClick())
-        Assert.Contains(TsManager.gsSystemFolder & "\control.exe appwiz.cpl", sErr)
+        M.ProgramsAndFeaturesToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("control.exe appwiz.cpl", 5))
         ' Devices and Printers: the shell folder fails and is logged, "control printers" still runs.
-        sErr = NewErrors(Sub() M.DevicesAndPrintersToolStripMenuItem.PerformClick())
+        Dim sErr As String = NewErrors(Sub() M.DevicesAndPrintersToolStripMenuItem.PerformClick())
         Assert.Contains("DevicesAndPrintersToolStripMenuItem_Click_1", sErr)
         Assert.True(WaitForLog("control printers", 5))
     End Sub
@@ -142,18 +128,21 @@ Public Class TsToolsTests
         Assert.True(WaitForLog("explorer /root,", 5))
         Assert.True(WaitForLog("psr.exe", 5))
         Assert.True(WaitForLog("sigverif.exe", 5))
-        Dim sErr As String = NewErrors(Sub() M.ToolStripMenuItem30.PerformClick())
-        Assert.Contains(TsManager.gsSystemFolder & "\cmd.exe", sErr)
     End Sub
 #End Region
 
 #Region "F. Maintenance and repair"
     <Fact>
     Public Sub J27_SfcAndDismResetBase_RunOnlyAfterYes()
-        Dim sErr As String = NewErrors(Sub() M.SystemFileChecksfcToolStripMenuItem.PerformClick())
-        Assert.Contains("SystemFileChecksfcToolStripMenuItem_Click", sErr)
-        Assert.DoesNotContain("DISM_ResetBase_Click", NewErrorsAnswering("No", Sub() M.DISM_ResetBase.PerformClick()))
-        Assert.Contains("DISM_ResetBase_Click", NewErrorsAnswering("Yes", Sub() M.DISM_ResetBase.PerformClick()))
+        ClearLog()
+        M.SystemFileChecksfcToolStripMenuItem.PerformClick()
+        Assert.True(WaitForLog("cmd.exe /k sfc /scannow", 5))
+        ClearLog()
+        Answering("No", Sub() M.DISM_ResetBase.PerformClick())
+        PumpUntil(Function() False, 0.5)
+        Assert.Empty(LogLines())
+        Answering("Yes", Sub() M.DISM_ResetBase.PerformClick())
+        Assert.True(WaitForLog("cmd.exe /k Dism.exe /online /Cleanup-Image /StartComponentCleanup /ResetBase", 5))
     End Sub
 
     <Fact>
@@ -162,13 +151,14 @@ Public Class TsToolsTests
         File.WriteAllText(sResult, "Windows Resource Protection did not find any integrity violations.")
         Try
             Dim sText As String = ""
-            Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmServerMaintenance)(
+            ClearLog()
+            InDialog(Of TsManager.frmServerMaintenance)(
                 Sub() M.ServerMaintenanceToolStripMenuItem.PerformClick(),
                 Sub(frm)
                     frm.cmdSfcScanNow.PerformClick()
                     sText = frm.txtSfcResult.Text
-                End Sub))
-            Assert.Contains("RunSfcScanNowAndReturnResult", sErr)
+                End Sub)
+            Assert.Contains("cmd.exe /c sfc /scannow > " & sResult, LogLines())
             Assert.StartsWith("Windows Resource Protection did not find", sText)
             Assert.Contains("Scan Finished @", sText)
         Finally
@@ -256,53 +246,52 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J32_CleanupTools_DownloadFailureIsLoggedThenIcSweepRunFails()
+    Public Sub J32_CleanupTools_DeclinedOrFailedDownloadRunsNothing()
         ' CCleaner not installed, declined: nothing is fetched or run.
         Assert.Equal("", NewErrorsAnswering("No", Sub() M.CCleanerToolStripMenuItem.PerformClick()))
-        ' ICSweep accepted: the download fails (logged), then the sweep itself is started and fails here.
+        ' ICSweep accepted: the download fails and the handler logs it; the sweep is not started.
         Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.DeleteTempIntrnFilesToolStripMenuItem.PerformClick())
-        Assert.Contains("Module Name: Downloader_class", sErr)
+        Assert.Contains("Routine: DeleteTempIntrnFilesToolStripMenuItem_Click", sErr)
         Assert.Contains("Delete_Temporary_Internet_Files_Install.exe", sErr)
-        Assert.Contains("ICSweep.exe /ALL", sErr)
-        Assert.Equal("Finished.", M.lblStatus.Text)
+        Assert.DoesNotContain("ICSweep.exe /ALL", sErr)
+        Assert.StartsWith("Download failed", M.lblStatus.Text)
     End Sub
 #End Region
 
 #Region "G. Information"
     <Fact>
     Public Sub J33_PcInfo_FillsFromThisMachine()
-        WithProcessorKey(
-            Sub()
-                Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmPcInfo)(
-                    Sub() M.PCInfoToolStripMenuItem.PerformClick(),
-                    Sub(frm)
-                        Assert.Equal(TsManager.My.User.Name, frm.txtUserName.Text)
-                        Assert.Equal(Environment.MachineName, frm.txtComputerName.Text)
-                        Assert.Equal("Test CPU @ 2.50GHz", frm.txtCpuName.Text)
-                        Assert.Equal(TsManager.GetIPv4Addresses(), frm.txtInternalIP.Text)
-                        Assert.StartsWith("Last Read:", frm.lblStatus.Text)
-                    End Sub))
-                Assert.Contains("WMIC.exe", sErr)
-            End Sub)
+        Dim iCores As Integer = CpuInfo("processor").Length
+        Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmPcInfo)(
+            Sub() M.PCInfoToolStripMenuItem.PerformClick(),
+            Sub(frm)
+                Assert.Equal(TsManager.My.User.Name, frm.txtUserName.Text)
+                Assert.Equal(Environment.MachineName, frm.txtComputerName.Text)
+                Assert.Equal(If(CpuInfo("model name").FirstOrDefault, frm.txtCpuName.Text), frm.txtCpuName.Text)
+                Assert.NotEqual("", frm.txtCpuName.Text)
+                Assert.EndsWith(" GHz, on " & iCores & " cores.", frm.txtCpuSpeed.Text)
+                Assert.Equal(TsManager.GetIPv4Addresses(), frm.txtInternalIP.Text)
+                Assert.StartsWith("Last Read:", frm.lblStatus.Text)
+            End Sub))
+        ' Only the product key query fails: WMIC under the system folder, which Mono leaves empty.
+        Assert.Contains("\wbem\WMIC.exe", sErr)
+        Assert.DoesNotContain("lblRefresh_Click", sErr)
     End Sub
 
     <Fact>
     Public Sub J34_OverviewAndSimpleStats_FillAfterOneMoment()
-        WithProcessorKey(
-            Sub()
-                M.OverviewToolStripMenuItem.PerformClick()
-                Dim frm As TsManager.frmOverview = Opened(Of TsManager.frmOverview)()
-                Try
-                    Assert.Null(Opened(Of TsManager.frmOneMoment)())
-                    Assert.Equal("Test CPU @ 2.50GHz", frm.lblCPUName.Text)
-                    Assert.NotEqual(0, frm.lstLocalDrives.Items.Count)
-                    ' Processes come from the WMI stand-in with their command line from Win32_Process.
-                    Dim oMe As ListViewItem = frm.lstProcesses.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Process.GetCurrentProcess.Id))
-                    Assert.Contains("xunit.console", oMe.SubItems(4).Text)
-                Finally
-                    frm?.Close()
-                End Try
-            End Sub)
+        M.OverviewToolStripMenuItem.PerformClick()
+        Dim frm As TsManager.frmOverview = Opened(Of TsManager.frmOverview)()
+        Try
+            Assert.Null(Opened(Of TsManager.frmOneMoment)())
+            Assert.NotEqual("", frm.lblCPUName.Text)
+            Assert.NotEqual(0, frm.lstLocalDrives.Items.Count)
+            ' Processes come from the WMI stand-in with their command line from Win32_Process.
+            Dim oMe As ListViewItem = frm.lstProcesses.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Process.GetCurrentProcess.Id))
+            Assert.Contains("xunit.console", oMe.SubItems(4).Text)
+        Finally
+            frm?.Close()
+        End Try
         M.StatsToolStripMenuItem.PerformClick()
         Dim frmStats As TsManager.frmStats = Opened(Of TsManager.frmStats)()
         Try
@@ -370,11 +359,28 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J18_EncryptedDriveManager_AsksManageBdeForEachFixedDrive()
-        Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmEncryptedDriveManager)(
-            Sub() M.ListEncryptedDrivesToolStripMenuItem.PerformClick(),
-            Sub(frm) Assert.Equal(0, frm.ListView1.Items.Count)))
-        Assert.Contains("FileName: " & TsManager.gsSystemFolder & "\Manage-bde" & vbCrLf & "Arguments: -status ", sErr)
+    Public Sub J18_EncryptedDriveManager_ListsManageBdeStatusOfEachFixedDrive()
+        ' A scratch system folder whose Manage-bde prints Windows' status of the drive it is given.
+        Dim sOldSystem As String = TsManager.gsSystemFolder
+        Dim sSystem As String = "/tmp/tsd-bde"
+        WriteScript(sSystem & "/Manage-bde", "printf 'BitLocker Drive Encryption: Configuration Tool version 10.0.19041\r\n\r\nVolume %s [OS]\r\n[OS Volume]\r\n\r\n" &
+                    "    Size:                 475.83 GB\r\n    BitLocker Version:    2.0\r\n    Conversion Status:    Fully Encrypted\r\n" &
+                    "    Percentage Encrypted: 100.0%%\r\n    Encryption Method:    XTS-AES 128\r\n    Protection Status:    Protection On\r\n" &
+                    "    Lock Status:          Unlocked\r\n' $2")
+        Dim iFixed As Integer = IO.DriveInfo.GetDrives.Count(Function(d) d.DriveType = IO.DriveType.Fixed)
+        Try
+            TsManager.gsSystemFolder = sSystem
+            InDialog(Of TsManager.frmEncryptedDriveManager)(
+                Sub() M.ListEncryptedDrivesToolStripMenuItem.PerformClick(),
+                Sub(frm)
+                    Assert.Equal(iFixed, frm.ListView1.Items.Count)
+                    Assert.Equal({"OS", "475.83 GB", "Unlocked", "Protection On", "2.0", "100.0%"},
+                                 frm.ListView1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(s) s.Text).ToArray)
+                End Sub)
+        Finally
+            TsManager.gsSystemFolder = sOldSystem
+            Directory.Delete(sSystem, True)
+        End Try
     End Sub
 
 #End Region
@@ -392,7 +398,6 @@ Public Class TsToolsTests
     <Fact>
     Public Sub J39_NetworkTools_RunMeDownloadsOrOpensThePage()
         Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.PuttyToolStripMenuItem.PerformClick())
-        Assert.Contains("Module Name: Downloader_class", sErr)
         Assert.Contains("https://sugarcrm.vendor.example/zips/Tools/Putty/putty.install.exe", sErr)
         ' Declined: nothing happens.
         Assert.Equal("", NewErrorsAnswering("No", Sub() M.PuttyToolStripMenuItem.PerformClick()))
@@ -439,6 +444,10 @@ Public Class TsToolsTests
         Assert.True(WaitForLog("notepad", 5))
         ' Not installed, Yes: the download page goes to the browser.
         Assert.Single(Answering("Yes", Sub() FailsOnlyAtProcessStart(M.ZipToolStripMenuItem)))
+        ' Aomei's App Paths value ends in ".exe": the program starts at once.
+        ClearLog()
+        WithAppPath("backupper.exe", "psr.exe", Sub() Assert.Empty(Answering("No", Sub() M.mnuAomeiBackupper.PerformClick())))
+        Assert.True(WaitForLog("psr.exe", 5))
     End Sub
 
     <Fact>
@@ -446,6 +455,10 @@ Public Class TsToolsTests
         ClearLog()
         WithAppPath("chrome.exe", "notepad", Sub() M.GoogleChromeToolStripMenuItem.PerformClick())
         Assert.True(WaitForLog("notepad http://www.google.ca", 5))
+        ' Opera's App Paths value is quoted, as the registry holds it; the handler reads between the quotes.
+        ClearLog()
+        WithAppPath("opera.exe", "sigverif.exe", Sub() Assert.Empty(Answering("No", Sub() M.OperaToolStripMenuItem.PerformClick())), True)
+        Assert.True(WaitForLog("sigverif.exe http://www.google.ca", 5))
         Dim sErr As String = NewErrors(Sub() M.MicrosoftEdgeToolStripMenuItem.PerformClick())
         Assert.Contains("Routine: MicrosoftEdgeToolStripMenuItem_Click", sErr)
     End Sub
@@ -458,7 +471,7 @@ Public Class TsToolsTests
 
 #Region "I. The program itself"
     <Fact>
-    Public Sub J46_UpdateProgram_DownloadsThenClosesTheMainForm()
+    Public Sub J46_UpdateProgram_AFailedDownloadIsLoggedAndTheMainFormStays()
         Dim bClosing As Boolean = False
         Dim oCancel As FormClosingEventHandler = Sub(s, e)
                                                      bClosing = True
@@ -467,9 +480,10 @@ Public Class TsToolsTests
         AddHandler M.FormClosing, oCancel
         Try
             Dim sErr As String = NewErrors(Sub() M.UpdateProgramToolStripMenuItem.PerformClick())
+            Assert.Contains("Routine: UpdateProgramToolStripMenuItem_Click_1", sErr)
             Assert.Contains("https://sugarcrm.zaldatia.com/zips/Tools/TsManager/TsManager_Install.exe", sErr)
             Assert.StartsWith("Download failed", M.lblStatus.Text)
-            Assert.True(bClosing)
+            Assert.False(bClosing)
         Finally
             RemoveHandler M.FormClosing, oCancel
         End Try

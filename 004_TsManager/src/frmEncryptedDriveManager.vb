@@ -126,8 +126,9 @@ Public Class frmEncryptedDriveManager
 
                         Dim sVolumeName As String = sText.Substring(iStart, iLast - iStart)
 
-                        ' Each offset is the label length plus 1 to skip the space after the
-                        ' colon. "Size:" is 5 characters, so the offset is 6.
+                        ' InStr is 1-based, so the label length alone skips the space after the
+                        ' colon; the plus 1 of the shorter labels skips one of their padding
+                        ' spaces. "Size:" is 5 characters, so the offset is 6.
                         iStart = InStr(iStart + 1, sText, "Size:") + 6
                         ' The +2 keeps "GB" in the text, so this assumes the size is reported in
                         ' GB.
@@ -138,7 +139,8 @@ Public Class frmEncryptedDriveManager
                         iLast = InStr(iStart + 1, sText, vbCrLf)
                         Dim sVersion As String = sText.Substring(iStart, iLast - iStart).Trim()
 
-                        iStart = InStr(iStart + 1, sText, "Percentage Encrypted:") + 22
+                        ' "Percentage Encrypted:" is the longest label, with a single space.
+                        iStart = InStr(iStart + 1, sText, "Percentage Encrypted:") + 21
                         iLast = InStr(iStart + 1, sText, vbCrLf)
                         Dim sPercentageEncrypted As String = sText.Substring(iStart, iLast - iStart).Trim()
 

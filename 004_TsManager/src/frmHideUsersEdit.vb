@@ -44,6 +44,7 @@ Do you want to remove from the list?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes The
                     Else
                         LoadTheForm = False
                         Me.Close()
+                        Exit Function
                     End If
                     cboUser.Enabled = True
                 Else

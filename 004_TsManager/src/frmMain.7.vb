@@ -189,7 +189,7 @@ Partial Public Class frmMain
             Dim sPath As String = AppPathFromRegistry("backupper.exe", "AOMEI Backupper Backup File")
 
             Dim sPath2Exe As String = ""
-            If sPath <> "" Then sPath2Exe = sPath.Substring(0, InStr(sPath, ".exe") + 4).Trim
+            If sPath <> "" Then sPath2Exe = sPath.Substring(0, InStr(sPath, ".exe") + 3).Trim
             RunMe("Aomei Backupper", sPath2Exe, "https://www2.aomeisoftware.com/download/adb/AOMEIBackupperStd.exe", True, True, False, False)
 
         Catch ex As Exception

@@ -7,7 +7,6 @@ Imports Tulpep.NotificationWindow
 ''' while the progress bar and label show progress, then runs the file if told, waiting if told.
 ''' </summary>
 Public Class Downloader_class
-    Private msModuleName As String = "Downloader_class"
     Private WithEvents moClient As New WebClient
     Private moProgressBar As ToolStripProgressBar
     Private moLabel As ToolStripStatusLabel
@@ -28,18 +27,16 @@ Public Class Downloader_class
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             End While
+            ' A failed download throws out of New: each caller's Try logs it.
             If moError IsNot Nothing Then
                 moLabel.Text = "Download failed: " & moError.Message
-                WriteToErrorLog(msModuleName, "New", sSourceUrl & ": " & moError.Message, Erl())
-            Else
-                moLabel.Text = "Download complete: " & sTargetFile
-                If bRunAfter Then
-                    Dim oProcess As Process = Process.Start(sTargetFile)
-                    If bWaitRunning AndAlso oProcess IsNot Nothing Then oProcess.WaitForExit()
-                End If
+                Throw New Exception(sSourceUrl & ": " & moError.Message, moError)
             End If
-        Catch ex As Exception
-            WriteToErrorLog(msModuleName, "New", sSourceUrl & ": " & ex.Message, Erl())
+            moLabel.Text = "Download complete: " & sTargetFile
+            If bRunAfter Then
+                Dim oProcess As Process = Process.Start(sTargetFile)
+                If bWaitRunning AndAlso oProcess IsNot Nothing Then oProcess.WaitForExit()
+            End If
         Finally
             moClient.Dispose()
         End Try

@@ -76,7 +76,7 @@ Module modWindows
     End Sub
 
     ''' <summary>
-    ''' Full path of a program from its App Paths key; else from the uninstall entry whose
+    ''' Full path of a program from its App Paths key, as the registry holds it; else from the uninstall entry whose
     ''' DisplayName is sDisplayName (its DisplayIcon, or InstallLocation plus the exe). "" if none.
     ''' </summary>
     Public Function AppPathFromRegistry(sExeName As String, sDisplayName As String) As String
@@ -106,7 +106,7 @@ Module modWindows
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "AppPathFromRegistry", sExeName & ": " & ex.Message, Erl())
         End Try
-        Return sPath.Trim(""""c)
+        Return sPath
     End Function
 
     ''' <summary> Opens a Settings page ("ms-settings:..."). </summary>
