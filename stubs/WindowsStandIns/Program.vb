@@ -116,8 +116,8 @@ Module Program
             Dim iColon As Integer = sLine.IndexOf(":"c)
             If iColon < 0 Then Continue For
             Dim sName As String = sLine.Substring(0, iColon).Trim
-            If sName = "processor" OrElse oProcessors.Count = 0 Then oProcessors.Add(New Dictionary(Of String, String))
-            oProcessors.Last()(sName) = sLine.Substring(iColon + 1).Trim
+            If sName = "processor" Then oProcessors.Add(New Dictionary(Of String, String))
+            If oProcessors.Count > 0 Then oProcessors.Last()(sName) = sLine.Substring(iColon + 1).Trim
         Next
         Registry.LocalMachine.DeleteSubKeyTree("HARDWARE\DESCRIPTION\System\CentralProcessor", False)
         For i As Integer = 0 To oProcessors.Count - 1
