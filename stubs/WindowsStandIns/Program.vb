@@ -150,7 +150,8 @@ Module Program
         Next
         Using oKey As RegistryKey = Registry.LocalMachine.CreateSubKey("HARDWARE\DESCRIPTION\System\BIOS")
             For Each sPair As String() In {({"SystemProductName", "product_name"}), ({"SystemManufacturer", "sys_vendor"})}
-                If File.Exists("/sys/class/dmi/id/" & sPair(1)) Then oKey.SetValue(sPair(0), File.ReadAllText("/sys/class/dmi/id/" & sPair(1)).Trim)
+                Dim sFile As String = "/sys/class/dmi/id/" & sPair(1)
+                If File.Exists(sFile) Then oKey.SetValue(sPair(0), File.ReadAllText(sFile).Trim)
             Next
             oKey.Flush()
         End Using
