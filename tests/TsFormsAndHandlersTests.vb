@@ -43,6 +43,9 @@ Public Class TsFormsAndHandlersTests
     <Fact>
     Public Sub About_ShowsTheNameAndVersion()
         Dim asSeen As New List(Of String)
+        ' frmMain_Load starts frmAbout's 5 s timer, which closes the box if it is open by then: let it tick first.
+        MainForm()
+        Assert.True(PumpUntil(Function() Not TsManager.My.MyProject.Forms.frmAbout.Timer1.Enabled, 10))
         OnModal(Sub() MainForm().AboutToolStripMenuItem.PerformClick(),
                 Sub(f)
                     Dim oAbout = TryCast(f, TsManager.frmAbout)
