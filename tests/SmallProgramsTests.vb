@@ -65,6 +65,15 @@ Public Class Run64Tests
     End Sub
 
     <Fact>
+    Public Sub AProgramThatFillsItsErrorPipeStillEnds()
+        ' More error output than a pipe holds, written before the program closes its output.
+        Dim p As Process = StartProgram("Run64.exe", "/bin/sh ""-c 'head -c 200000 /dev/zero >&2; echo done'""")
+        Dim bEnded As Boolean = p.WaitForExit(20000)
+        StopProgram(p)
+        Assert.True(bEnded)
+    End Sub
+
+    <Fact>
     Public Sub FormRunsTheProgramAndShowsTheBitness()
         Dim frm As New Run64.frmMain
         frm.Show()

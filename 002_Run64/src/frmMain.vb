@@ -52,26 +52,28 @@ Public Class frmMain
         Dim bResults As Boolean = False
         Try
             sReturnResult = ""
-            Dim objProcess As New Process()
-            objProcess.StartInfo.FileName = FilePathToRun
-            objProcess.StartInfo.Arguments = sArguments
-            objProcess.StartInfo.RedirectStandardOutput = True
-            objProcess.StartInfo.RedirectStandardError = True
-            ' Redirecting standard output and error requires UseShellExecute to be False.
-            objProcess.StartInfo.UseShellExecute = False
-            objProcess.StartInfo.CreateNoWindow = bShowWindow
-            objProcess.Start()
-            sReturnResult = objProcess.StandardOutput.ReadToEnd
-            sReturnErrors = objProcess.StandardError.ReadToEnd
-            ' Success means nothing was written to standard error; the exit code is not read.
-            If sReturnErrors = "" Then
-                bResults = True
-            Else
-                bResults = False
-            End If
-            ' "None" is set after the success test, so it never affects the returned result.
-            If sReturnResult = "" Then sReturnResult = "None"
-            If sReturnErrors = "" Then sReturnErrors = "None"
+            Using objProcess As New Process()
+                objProcess.StartInfo.FileName = FilePathToRun
+                objProcess.StartInfo.Arguments = sArguments
+                objProcess.StartInfo.RedirectStandardOutput = True
+                objProcess.StartInfo.RedirectStandardError = True
+                ' Redirecting standard output and error requires UseShellExecute to be False.
+                objProcess.StartInfo.UseShellExecute = False
+                objProcess.StartInfo.CreateNoWindow = Not bShowWindow
+                objProcess.Start()
+                Dim tErrors As System.Threading.Tasks.Task(Of String) = objProcess.StandardError.ReadToEndAsync()
+                sReturnResult = objProcess.StandardOutput.ReadToEnd
+                sReturnErrors = tErrors.Result
+                ' Success means nothing was written to standard error; the exit code is not read.
+                If sReturnErrors = "" Then
+                    bResults = True
+                Else
+                    bResults = False
+                End If
+                ' "None" is set after the success test, so it never affects the returned result.
+                If sReturnResult = "" Then sReturnResult = "None"
+                If sReturnErrors = "" Then sReturnErrors = "None"
+            End Using
         Catch ex As Exception
 
         End Try
