@@ -171,16 +171,16 @@ Public Class frmActivation
             ' This collapses the blank line left by a wi.exe call that printed nothing. It is a
             ' single pass, so three empty results in a row still leave one blank line.
             sWindowsKey = sWindowsKey.Replace(vbNewLine & vbNewLine, vbNewLine)
-            txtFoundKeys.Text = sWindowsKey
+            txtFoundKeys.BeginInvoke(Sub() txtFoundKeys.Text = sWindowsKey)
 
             ' The keys are matched on their last five characters against the partial key that
             ' slmgr /dlv reports.
             Dim sArray() As String = sWindowsKey.Split(New String() {vbNewLine}, StringSplitOptions.None)
             For Each sKey As String In sArray
                 ' The split always ends with an empty element because every result is followed by
-                ' vbNewLine. A line shorter than five characters throws here and goes to the
-                ' Catch, so any lines after it are not compared.
-                If sKey.Substring(sKey.Length - 5) = sPartialKey Then
+                ' vbNewLine. A line shorter than five characters is skipped, so the lines after it
+                ' are still compared.
+                If sKey.Length >= 5 AndAlso sKey.Substring(sKey.Length - 5) = sPartialKey Then
                     gsWindowsKey = sKey
                     Exit Sub
                 End If
@@ -223,14 +223,15 @@ Public Class frmActivation
 
     Private Sub GetKeyFromBios()
         Try
-            Dim ps As PowerShell = PowerShell.Create
-            Dim sb As New StringBuilder
-            sb.AppendLine("$cert = ((Get-WmiObject -query ‘select * from SoftwareLicensingService’).OA3xOriginalProductKey)")
-            ps.AddScript(sb.ToString)
-            ps.Invoke()
-            ' The script only assigns $cert, so the value is read back from the runspace rather
-            ' than from the result of Invoke.
-            gsBiosKey = CStr(ps.Runspace.SessionStateProxy.GetVariable("cert"))
+            Using ps As PowerShell = PowerShell.Create
+                Dim sb As New StringBuilder
+                sb.AppendLine("$cert = ((Get-WmiObject -query ‘select * from SoftwareLicensingService’).OA3xOriginalProductKey)")
+                ps.AddScript(sb.ToString)
+                ps.Invoke()
+                ' The script only assigns $cert, so the value is read back from the runspace rather
+                ' than from the result of Invoke.
+                gsBiosKey = CStr(ps.Runspace.SessionStateProxy.GetVariable("cert"))
+            End Using
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "GetKeyFromBios", ex.Message, Erl)
         End Try

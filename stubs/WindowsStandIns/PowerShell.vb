@@ -10,6 +10,7 @@ Namespace System.Management.Automation
     End Class
 
     Public Class PowerShell
+        Implements IDisposable
 
         Private ReadOnly moCommands As New List(Of String)
 
@@ -39,6 +40,10 @@ Namespace System.Management.Automation
             If Not String.IsNullOrEmpty(sLog) Then IO.File.AppendAllText(sLog, "powershell " & sScript & vbLf)
             Return New Collection(Of T)
         End Function
+
+        ' No runspace of its own is kept open, so there is nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
 End Namespace
