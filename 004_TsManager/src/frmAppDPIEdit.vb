@@ -59,8 +59,10 @@ Public Class frmAppDPIEdit
 
         Try
             ' Writes a string value named by the path, holding the chosen layer text.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows NT\CurrentVersion\AppCompatFlags\Layers", txtPath.Text, cboValue.Text)
-            bRetValue = True
+            If txtPath.Text <> "" Then
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows NT\CurrentVersion\AppCompatFlags\Layers", txtPath.Text, cboValue.Text)
+                bRetValue = True
+            End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "SaveTheForm", ex.Message, Erl())
         End Try
@@ -86,6 +88,7 @@ Public Class frmAppDPIEdit
 
         Else
             e.Cancel = True
+            mbOkToClose = True
         End If
     End Sub
 End Class
