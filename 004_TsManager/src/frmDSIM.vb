@@ -22,7 +22,8 @@ Public Class frmDSIM
             mbRunning = True
             RunPowerShellScriptAndReturnResult("DISM /Online /Cleanup-Image /RestoreHealth", sRet, sErr, True)
         Catch ex As Exception
-
+            sErr = sErr & ex.Message
+            WriteToErrorLog(msModuleName, "RunDSIM", ex.Message, Erl())
         End Try
     End Sub
 
