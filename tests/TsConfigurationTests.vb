@@ -94,6 +94,15 @@ Public Class TsConfigurationTests
                          End Sub, "No")
         Assert.Single(lsBoxes)
         Assert.Equal(0, Registry.GetValue(msNoDrives, "NoDrives", Nothing))
+        ' ALL sets the 26 drive bits, and showing the drives again from there asks to restart.
+        lsBoxes = Dialog(Sub() frm.HideADriveToolStripMenuItem.PerformClick(),
+                         Sub(f As TsManager.frmHideADrive)
+                             f.cboLetter.Text = "ALL"
+                             f.cmdHideDrive.PerformClick()
+                             Assert.Equal(67108863, Registry.GetValue(msNoDrives, "NoDrives", Nothing))
+                             f.cmdDoNotHide.PerformClick()
+                         End Sub, "No", "No")
+        Assert.Equal(2, lsBoxes.Count)
     End Sub
 
     ' ---- J20 ----

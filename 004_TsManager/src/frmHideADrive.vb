@@ -139,7 +139,7 @@ Public Class frmHideADrive
         Try
             ' Writing under HKEY_LOCAL_MACHINE needs administrator rights. A failure only lands in
             ' the error log, and no prompt follows.
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", NumberFromDriveLetter(cboLetter.Text), Microsoft.Win32.RegistryValueKind.DWord)
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", If(cboLetter.Text = "ALL", 67108863, CInt(NumberFromDriveLetter(cboLetter.Text))), Microsoft.Win32.RegistryValueKind.DWord)
             ReadRegistry()
             ' The reboot offer is skipped only when ReadRegistry found no NoDrives value and set
             ' its not-hiding status.
@@ -178,10 +178,9 @@ Public Class frmHideADrive
             ReadRegistry()
 
             Dim sAfterValue As Single = MakeZeroIfNull(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", "N/A"), "")
-            ' Only a previous value from 1 (A:) to 33554432 (Z:) leads to the reboot prompt. The
-            ' value just written is 0, so the after check passes. A previous ALL value of 67108863
-            ' lies above the range and gets no prompt.
-            If sBeforeValue >= 1 And sBeforeValue <= 33554432 Then
+            ' Only a previous value from 1 (A:) to 67108863 (ALL) leads to the reboot prompt. The
+            ' value just written is 0, so the after check passes.
+            If sBeforeValue >= 1 And sBeforeValue <= 67108863 Then
                 If sAfterValue < 1 Or sAfterValue > 33554432 Then
                     If MsgBox("Need to Reboot for changes to take effect." & vbNewLine & "Do you want to reboot now?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         If MsgBox("Are you REALLY Sure?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
