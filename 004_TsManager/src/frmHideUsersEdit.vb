@@ -38,6 +38,7 @@ Do you want to remove from the list?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes The
                         ' get users
                         Dim mkey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon\SpecialAccounts\UserList", True)
                         mkey.DeleteValue(sUser)
+                        mkey.Close()
                         mkey = Nothing
                         LoadTheForm = True
                         Exit Function
@@ -80,11 +81,14 @@ Do you want to remove from the list?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes The
                 sDomainName = My.User.Name.Substring(0, InStr(My.User.Name, "\") - 1)
             End If
 
-            Dim searcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_UserAccount")
-
-            For Each QueryObj As Management.ManagementObject In searcher.Get
-                cboUser.Items.Add(QueryObj("Name").ToString)
-            Next
+            Using searcher = New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_UserAccount")
+                Using results = searcher.Get
+                    For Each QueryObj As Management.ManagementObject In results
+                        cboUser.Items.Add(QueryObj("Name").ToString)
+                        QueryObj.Dispose()
+                    Next
+                End Using
+            End Using
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "PopulateUsersComboBox", ex.Message, Erl())

@@ -10,6 +10,8 @@ Imports System.Text.RegularExpressions
 Namespace System.Management
 
     Public Class ManagementObject
+        Inherits ComponentModel.Component
+
         Friend ReadOnly Properties As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
 
         Default Public ReadOnly Property Item(propertyName As String) As Object
@@ -21,9 +23,16 @@ Namespace System.Management
 
     Public Class ManagementObjectCollection
         Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        ' The rows are plain objects here; there is no query to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
+        Inherits ComponentModel.Component
+
         Private ReadOnly msQuery As String
 
         ' Processor times of the last Win32_PerfFormattedData_PerfProc_Process query, to measure from.
@@ -65,7 +74,7 @@ Namespace System.Management
             Select Case sClass
                 Case "win32_useraccount"
                     For Each sLine As String In File.ReadAllLines("/etc/passwd")
-                        If sLine.Contains(":") Then Yield Row("Name", sLine.Split(":"c)(0))
+                        If sLine.Contains(":") Then Yield Row("Name", sLine.Split(":"c)(0), "Domain", Environment.MachineName)
                     Next
                 Case "win32_networkadapterconfiguration"
                     For Each n As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces
