@@ -197,7 +197,12 @@ Public Class TsSessionsTests
             Assert.True(frmKill.cmdKill.Enabled)
             frmKill.cmdKill.PerformClick()
             Assert.Contains("taskkill.exe" & vbCrLf & "Arguments: /F /T /IM ""notepad.exe"" /FI ""USERNAME eq BOB""", ErrorLogText(iLog))
+            ' A session that joins the list above BOB's leaves BOB chosen after a refresh.
+            frm.ListView1.Items.Insert(0, New ListViewItem({"7", "ANNA"}))
+            frmKill.cmdRefreshListNow.PerformClick()
+            Assert.Equal("BOB", frmKill.cboUserName.Text)
         Finally
+            frm.ListView1.Items.Cast(Of ListViewItem).Where(Function(i) i.SubItems(1).Text = "ANNA").ToList.ForEach(Sub(i) i.Remove())
             frmKill.Close()
         End Try
     End Sub

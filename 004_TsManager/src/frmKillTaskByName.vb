@@ -11,9 +11,11 @@ Public Class frmKillTaskByName
     Private Sub LoadComboBox()
         Try
             Dim iIndex As Integer = -1
+            Dim sUser As String = ""
 
             If cboUserName.Items.Count > 0 Then
                 iIndex = cboUserName.SelectedIndex
+                sUser = CStr(cboUserName.SelectedItem)
                 cboUserName.Items.Clear()
             End If
 
@@ -24,7 +26,7 @@ Public Class frmKillTaskByName
                 cboUserName.Items.Add(anItem.SubItems(1).Text)
             Next
             If iIndex > 0 Then
-                cboUserName.SelectedIndex = iIndex
+                cboUserName.SelectedIndex = Math.Max(0, cboUserName.Items.IndexOf(sUser))
             End If
             Refresh()
         Catch ex As Exception
