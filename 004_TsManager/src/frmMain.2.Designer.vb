@@ -1000,14 +1000,16 @@ Partial Class frmMain
         'BluetoothOtherDevicesToolStripMenuItem
         '
         Me.BluetoothOtherDevicesToolStripMenuItem.Name = "BluetoothOtherDevicesToolStripMenuItem"
-        Me.BluetoothOtherDevicesToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.BluetoothOtherDevicesToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.Shift) _
+            Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
         Me.BluetoothOtherDevicesToolStripMenuItem.Size = New System.Drawing.Size(322, 22)
         Me.BluetoothOtherDevicesToolStripMenuItem.Text = "Bluetooth && Other Devices"
         '
         'DefaultApplicationsToolStripMenuItem
         '
         Me.DefaultApplicationsToolStripMenuItem.Name = "DefaultApplicationsToolStripMenuItem"
-        Me.DefaultApplicationsToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
+        Me.DefaultApplicationsToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.Shift) _
+            Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
         Me.DefaultApplicationsToolStripMenuItem.Size = New System.Drawing.Size(322, 22)
         Me.DefaultApplicationsToolStripMenuItem.Text = "Default Applications"
         '
