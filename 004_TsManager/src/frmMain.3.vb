@@ -294,6 +294,9 @@ Partial Public Class frmMain
                     ' instead, only on Yes, and the caller decides what to do.
                     If What = WhatToRun.ClassicShell Then
                         DownloadAfter = True
+                    ElseIf What = WhatToRun.Putty Then
+                        ' The source is a web page, so it is opened in the browser to get the installer.
+                        System.Diagnostics.Process.Start(sSource)
                     Else
                         Me.Cursor = Cursors.WaitCursor
                         ' Every tool downloads to the same TempFile.exe in the temp folder, so
