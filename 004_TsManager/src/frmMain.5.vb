@@ -171,6 +171,8 @@ Partial Public Class frmMain
 
             If WriteTextToFile(sScript, sFile_path, True) Then
                 RunThisElevated(sFile_path, "", False, False)
+            Else
+                Exit Sub
             End If
 
             Dim iAns As Integer
@@ -438,7 +440,6 @@ Partial Public Class frmMain
         Handles PrintServerPropertiesToolStripMenuItem.Click
 
         Try
-            Shell("printui /s /t2")
             RunMyProcess(gsSystemFolder & "\RUNDLL32.EXE", "PRINTUI.DLL,PrintUIEntry /s /t2", False, "", True)
 
         Catch ex As Exception
@@ -612,6 +613,8 @@ Partial Public Class frmMain
                     If File.Exists(sFullPath) = True Then
                         bInstalled = True
                     End If
+                Else
+                    bDownload = True
                 End If
             End If
 
