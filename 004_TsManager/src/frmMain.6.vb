@@ -528,7 +528,7 @@ Partial Public Class frmMain
 
         Try
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\PasswordLess\Device", "DevicePasswordLessBuildVersion", 0, RegistryValueKind.DWord)
-            Shell("netplwiz.exe or control userpasswords2", AppWinStyle.NormalFocus)
+            Shell("netplwiz.exe", AppWinStyle.NormalFocus)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "AllowPasswordlessToolStripMenuItem_Click", ex.Message, Erl)
             Exit Sub
@@ -538,7 +538,7 @@ Partial Public Class frmMain
     Private Sub DisablePasswordlessToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DisablePasswordlessToolStripMenuItem.Click
         Try
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\PasswordLess\Device", "DevicePasswordLessBuildVersion", 2, RegistryValueKind.DWord)
-            Shell("netplwiz.exe or control userpasswords2", AppWinStyle.NormalFocus)
+            Shell("netplwiz.exe", AppWinStyle.NormalFocus)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "AllowPasswordlessToolStripMenuItem_Click", ex.Message, Erl)
             Exit Sub
