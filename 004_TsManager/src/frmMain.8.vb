@@ -235,8 +235,9 @@ Partial Public Class frmMain
             End If
             'Create the task
             Dim sUsername As String = " /RU ♥NT AUTHORITY\SYSTEM♥ "
-            ' The script path is quoted because the application folder may contain spaces.
-            Dim sPath As String = "cscript " & DoubleQuoteMyPath(msUpdateScriptFile)
+            ' The script path is quoted because the application folder may contain spaces; the
+            ' quotes are escaped so SCHTASKS keeps them inside the /tr value.
+            Dim sPath As String = "cscript " & DoubleQuoteMyPath(msUpdateScriptFile).Replace(Chr(34), "\" & Chr(34))
             Dim sCmd As String = ""
             ' Both tasks run as SYSTEM with highest privileges, and /F replaces any existing task
             ' with the same name. The reboot task runs Sunday 03:00, five hours after the Saturday
