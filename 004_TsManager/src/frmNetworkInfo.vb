@@ -1,3 +1,5 @@
+Imports System.Linq
+
 Public Class frmNetworkInfo
     Private msModuleName As String = "frmNetworkInfo"
 
@@ -59,12 +61,12 @@ Public Class frmNetworkInfo
                 'These next 2 convoluted lines are used to get the NEXT IP Address If there is one. This usually indicates an APIPA address and then 
                 'a static IP on the same card.
                 'https://stackoverflow.com/questions/46890100/add-secondary-ipv4-address-in-windows-programatically
-                If adapter.GetIPProperties().UnicastAddresses.Count > 1 Then
-                    ' UnicastAddresses holds every address family, so either part may be an IPv6
-                    ' address.
-                    item.SubItems.Add(adapter.GetIPProperties().UnicastAddresses(1).Address.ToString() & "  /  " & adapter.GetIPProperties().UnicastAddresses(0).Address.ToString())
+                Dim lstIpv4 = adapter.GetIPProperties().UnicastAddresses.Where(Function(u) u.Address.AddressFamily = Net.Sockets.AddressFamily.InterNetwork).ToList()
+                If lstIpv4.Count > 1 Then
+                    ' Only IPv4 entries of UnicastAddresses are used here.
+                    item.SubItems.Add(lstIpv4(1).Address.ToString() & "  /  " & lstIpv4(0).Address.ToString())
                 Else
-                    item.SubItems.Add(ReturnString(adapter.GetIPProperties().UnicastAddresses, 0))
+                    item.SubItems.Add(ReturnString(lstIpv4, 0))
                 End If
 
                 item.SubItems.Add(ReturnString(adapter.GetIPProperties().GatewayAddresses, 0))
@@ -76,7 +78,8 @@ Public Class frmNetworkInfo
                 item.SubItems.Add(ReturnMySpeed(adapter.Speed))
                 ' Any exception in this loop goes to the outer Catch, so adapters after the
                 ' failing one are not listed.
-                item.SubItems.Add(adapter.GetIPProperties().GetIPv4Properties().Index)
+                Dim oIpv4Props = adapter.GetIPProperties().GetIPv4Properties()
+                item.SubItems.Add(If(oIpv4Props Is Nothing, "", oIpv4Props.Index.ToString()))
                 ' Filled later by NetworkTypes.
                 item.SubItems.Add("")   'Network Type
                 ListView1.Items.Add(item)
@@ -127,16 +130,13 @@ Public Class frmNetworkInfo
     Private Function ReturnMySpeed(lSpeed As Long) As String
         ReturnMySpeed = ""
         Try
-            ' Long / Long gives a Double, and assigning it back to lSpeed rounds to the nearest
-            ' even whole number. 1,000,000,000 gives "1 Gig/Sec", 2,500,000,000 gives "2 Gig/Sec"
-            ' and 100,000,000 gives "100 Meg/Sec".
+            ' Long / Long gives a Double, which is returned as is. 1,000,000,000 gives
+            ' "1 Gig/Sec", 2,500,000,000 gives "2.5 Gig/Sec" and 100,000,000 gives "100 Meg/Sec".
             If lSpeed >= 1000000000 Then
-                lSpeed = lSpeed / 1000000000
-                Return lSpeed & " Gig/Sec"
+                Return (lSpeed / 1000000000) & " Gig/Sec"
             End If
             If lSpeed >= 1000000 Then
-                lSpeed = lSpeed / 1000000
-                Return lSpeed & " Meg/Sec"
+                Return (lSpeed / 1000000) & " Meg/Sec"
             End If
             ' Negative speeds give an empty cell. Values from 0 to 999,999 are shown as bits.
             If lSpeed < 0 Then
