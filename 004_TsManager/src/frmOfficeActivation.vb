@@ -85,30 +85,33 @@ Public Class frmOfficeActivation
 		Dim lReturnVal As Boolean = False
 		Try
 			sReturnResult = ""
-			Dim oChildProcess As New Process()
-			oChildProcess.StartInfo.FileName = "cscript"
-			' The relative "ospp.vbs" argument is resolved against this directory.
-			If sWorkingDir <> "" Then
-				oChildProcess.StartInfo.WorkingDirectory = sWorkingDir
-			End If
-			oChildProcess.StartInfo.Arguments = sScriptStringOrFile
-			oChildProcess.StartInfo.RedirectStandardOutput = True
-			oChildProcess.StartInfo.RedirectStandardError = True
-			' Redirecting stdout and stderr requires UseShellExecute to be False.
-			oChildProcess.StartInfo.UseShellExecute = False
-			' Callers pass True here, which sets CreateNoWindow, so no console window appears.
-			oChildProcess.StartInfo.CreateNoWindow = bShowWindow
-			oChildProcess.Start()
-			sReturnResult = oChildProcess.StandardOutput.ReadToEnd
-			sReturnErrors = oChildProcess.StandardError.ReadToEnd
+			Using oChildProcess As New Process()
+				oChildProcess.StartInfo.FileName = "cscript"
+				' The relative "ospp.vbs" argument is resolved against this directory.
+				If sWorkingDir <> "" Then
+					oChildProcess.StartInfo.WorkingDirectory = sWorkingDir
+				End If
+				oChildProcess.StartInfo.Arguments = sScriptStringOrFile
+				oChildProcess.StartInfo.RedirectStandardOutput = True
+				oChildProcess.StartInfo.RedirectStandardError = True
+				' Redirecting stdout and stderr requires UseShellExecute to be False.
+				oChildProcess.StartInfo.UseShellExecute = False
+				' Callers pass True here, which sets CreateNoWindow, so no console window appears.
+				oChildProcess.StartInfo.CreateNoWindow = bShowWindow
+				oChildProcess.Start()
+				Dim tErrors As System.Threading.Tasks.Task(Of String) = oChildProcess.StandardError.ReadToEndAsync()
+				sReturnResult = oChildProcess.StandardOutput.ReadToEnd
+				sReturnErrors = tErrors.Result
+				oChildProcess.WaitForExit()
+			End Using
 
-			' The result is False only when stdout and stderr are both non-empty or an exception
-			' occurs. Output with no errors, or errors with no output, both count as success.
+			' The result is False when stderr is non-empty or an exception occurs. Output with
+			' no errors counts as success.
 			If sReturnResult = "" And sReturnErrors = "" Then
 				lReturnVal = True
 			Else
 				If sReturnResult = "" Then
-					lReturnVal = True
+					lReturnVal = False
 				Else
 					If sReturnErrors <> "" Then
 						lReturnVal = False
@@ -257,6 +260,8 @@ Public Class frmOfficeActivation
 				Else
 					cmdRemove.Enabled = False
 				End If
+			Else
+				cmdRemove.Enabled = False
 			End If
 
 			If ListView1.Items.Count > 0 Then
@@ -286,6 +291,7 @@ Public Class frmOfficeActivation
 				End If
 			Else
 				cmdActivate.Enabled = False
+				lblTooManyKeys.Visible = False
 			End If
 		Catch ex As Exception
 			WriteToErrorLog(msModuleName, "Timer1_Tick", ex.Message, Erl)
