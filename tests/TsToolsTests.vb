@@ -235,8 +235,8 @@ Public Class TsToolsTests
             frm = Opened(Of TsManager.frmOutlookTempFolders)()
             Dim oRow As ListViewItem = frm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = "olkuser")
             Assert.Equal(sFolder, oRow.SubItems(2).Text)
-            Assert.Equal(FormatNumber(3, 1), oRow.SubItems(3).Text)
-            Assert.True(CDbl(frm.lblTotalSpace.Text) >= 3)
+            Assert.Equal(FormatNumber(2.6, 1), oRow.SubItems(3).Text)
+            Assert.True(CDbl(frm.lblTotalSpace.Text) >= 2.6)
         Finally
             frm?.Close()
             Registry.LocalMachine.DeleteSubKeyTree(sProfiles, False)

@@ -17,7 +17,7 @@ Public Class frmOutlookTempFolders
             Me.Show()
 
             If LoadtTheList() Then
-
+                bReturnValue = True
             End If
 
         Catch ex As Exception
@@ -35,9 +35,9 @@ Public Class frmOutlookTempFolders
             For Each item As ListViewItem In ListView1.Items
 
                 ' DirSize is in bytes and is divided by 1,000,000, not 1,048,576. The result lands
-                ' in a Long, so it is rounded to whole megabytes and the decimal shown is always
-                ' 0. For example, 2,600,000 bytes shows as "3.0".
-                Dim dSize As Long = MakeZeroIfNull(DirSize(item.SubItems(2).Text, True), "")
+                ' in a Double, so the decimal shown is kept. For example, 2,600,000 bytes shows
+                ' as "2.6".
+                Dim dSize As Double = MakeZeroIfNull(DirSize(item.SubItems(2).Text, True), "")
                 If dSize > 0 Then
                     dSize = dSize / 1000000
                 End If
