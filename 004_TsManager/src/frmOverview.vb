@@ -400,10 +400,13 @@ Public Class frmOverview
     Public Function GetCommandLineOfProcess(pID As Long) As String
         Dim sReturn As String = ""
         Try
-            Dim searcher As New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process WHERE ProcessId = " & pID)
-            For Each m As ManagementObject In searcher.Get()
-                sReturn = m("CommandLine")
-            Next
+            Using searcher As New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Process WHERE ProcessId = " & pID)
+                Using results As ManagementObjectCollection = searcher.Get()
+                    For Each m As ManagementObject In results
+                        sReturn = m("CommandLine")
+                    Next
+                End Using
+            End Using
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "GetCommandLineOfProcess", ex.Message, Erl())
         Finally
@@ -416,7 +419,7 @@ Public Class frmOverview
             Dim Temp As New Processes_class
             Dim sProcList() As Process = Process.GetProcesses()
             For Each proc As Process In sProcList
-                If proc.Id = 0 Then
+                If proc.Id = 0 AndAlso li.Text = "0" Then
                     li.Text = 0
                     li.SubItems(2).Text = ""
                 Else
