@@ -64,15 +64,17 @@ Public Class frmPcInfo
 260:        txtComputerModel.Text = oHardwriteData.Model
 270:        txtManufacturer.Text = oHardwriteData.Manufacturer
 
-280:        Dim sValue As String = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("ProcessorNameString").ToString.Trim
-            txtCpuName.Text = sValue
+            Using oCpuKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0"), oCpusKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor")
+280:            Dim sValue As String = oCpuKey.GetValue("ProcessorNameString").ToString.Trim
+                txtCpuName.Text = sValue
 
-290:        Dim sValue2 As String = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("Identifier").ToString.Trim
-            txtCpuIdentifier.Text = sValue2
+290:            Dim sValue2 As String = oCpuKey.GetValue("Identifier").ToString.Trim
+                txtCpuIdentifier.Text = sValue2
 
-300:        Dim dMhz As Double = MakeZeroIfNull(My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("~mhz").ToString.Trim)
-310:        Dim dCores As Double = MakeZeroIfNull(My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor").SubKeyCount)
-320:        txtCpuSpeed.Text = FormatNumber(dMhz / 1000, 2, TriState.UseDefault, TriState.UseDefault, TriState.True) & " GHz, on " & dCores & " cores."
+300:            Dim dMhz As Double = MakeZeroIfNull(oCpuKey.GetValue("~mhz").ToString.Trim)
+310:            Dim dCores As Double = MakeZeroIfNull(oCpusKey.SubKeyCount)
+320:            txtCpuSpeed.Text = FormatNumber(dMhz / 1000, 2, TriState.UseDefault, TriState.UseDefault, TriState.True) & " GHz, on " & dCores & " cores."
+            End Using
 
 330:        txtTotalMemory.Text = FormatNumber(MakeZeroIfNull(My.Computer.Info.TotalPhysicalMemory), 0, TriState.UseDefault, TriState.UseDefault, TriState.True)
 340:        txtFreeMemory.Text = FormatNumber(MakeZeroIfNull(My.Computer.Info.AvailablePhysicalMemory), 0, TriState.UseDefault, TriState.UseDefault, TriState.True)
