@@ -4,9 +4,9 @@ Public Class frmPrinterPorts
     Dim msModuleName As String = "frmPrinterPorts"
 
     Private Sub GetMyPrinters()
+        Dim searcher As ManagementObjectSearcher = Nothing
+        Dim collection As ManagementObjectCollection = Nothing
         Try
-            Dim searcher As ManagementObjectSearcher
-            Dim collection As ManagementObjectCollection
             Dim manage As ManagementObject
 
             searcher = New ManagementObjectSearcher("Select * from Win32_Printer")
@@ -61,6 +61,9 @@ Public Class frmPrinterPorts
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "cmdFindPrinters_Click", ex.Message, Erl)
 
+        Finally
+            If collection IsNot Nothing Then collection.Dispose()
+            If searcher IsNot Nothing Then searcher.Dispose()
         End Try
     End Sub
 
