@@ -22,18 +22,15 @@ Public Class frmScheduleShutDown
 
         Try
             cboRepetition.SelectedIndex = 0
-            Dim sDomain As String = GetDomainName()
-
-            If sDomain = "" Then
-                sDomain = My.User.Name.Substring(0, InStr(My.User.Name, "\") - 1)
-            End If
-
-            Dim searcher As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_UserAccount")
-            For Each mo As System.Management.ManagementObject In searcher.Get
-                ' The names use the same "domain\name" form as My.User.Name so the current user
-                ' can be preselected below.
-                cboUserName.Items.Add(sDomain & "\" & mo("Name").ToString)
-            Next
+            Using searcher As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_UserAccount")
+                Using results As System.Management.ManagementObjectCollection = searcher.Get
+                    For Each mo As System.Management.ManagementObject In results
+                        ' The names use the same "domain\name" form as My.User.Name so the current user
+                        ' can be preselected below.
+                        cboUserName.Items.Add(mo("Domain").ToString & "\" & mo("Name").ToString)
+                    Next
+                End Using
+            End Using
 
             For i As Integer = 0 To cboUserName.Items.Count - 1
                 If cboUserName.Items(i).ToString = My.User.Name Then
