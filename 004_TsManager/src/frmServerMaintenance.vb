@@ -157,21 +157,24 @@ Public Class frmServerMaintenance
             ' The label holds the pid shown by TimerSfc. Kill is disabled whenever that pid is 0.
             killChildrenProcessesOf(CUInt(lblSfcProcessID.Text))
         Catch ex As Exception
-
+            WriteToErrorLog(msModuleName, "cmdSfcKill_Click", ex.Message, Erl)
+            SetStatus(ex.Message, Color.Red)
         End Try
 
     End Sub
 
     ''' <summary>
-    ''' Handles Scan Now. The Finally block runs even when a scan is already running, so a second
-    ''' click also rereads the result file and appends a Scan Finished line.
+    ''' Handles Scan Now. When a scan is already running, a second click only updates the timer
+    ''' label; the Finally cleanup runs only for the click that started the scan.
     ''' </summary>
     Private Sub cmdSfcScanNow_Click(sender As Object, e As EventArgs) Handles cmdSfcScanNow.Click
+        Dim bStarted As Boolean = False
         Try
 
             If mbSfcScanIsRunning Then
                 lblSfcTimer.Text = "Running Now..."
             Else
+                bStarted = True
 
 
                 ' This start time is only shown until ReadSfcResult replaces it with the result
@@ -204,15 +207,17 @@ Public Class frmServerMaintenance
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "cmdSfcScanNow_Click", ex.Message, Erl)
         Finally
-            lblSfcProcessID.Text = 0
-            cmdSfcKill.Enabled = False
+            If bStarted Then
+                lblSfcProcessID.Text = 0
+                cmdSfcKill.Enabled = False
 
-            ReadSfcResult()
+                ReadSfcResult()
 
-            txtSfcResult.Text &= vbCrLf & vbCrLf & "Scan Finished @ " & Format(Now.ToUniversalTime, "yyyy-MM-dd HH:mm:ss") & " (ut)" & vbCrLf & ""
+                txtSfcResult.Text &= vbCrLf & vbCrLf & "Scan Finished @ " & Format(Now.ToUniversalTime, "yyyy-MM-dd HH:mm:ss") & " (ut)" & vbCrLf & ""
 
-            Sfc_Wait.Visible = False
-            TimerSfc3Seconds.Enabled = False
+                Sfc_Wait.Visible = False
+                TimerSfc3Seconds.Enabled = False
+            End If
         End Try
     End Sub
 
@@ -234,6 +239,7 @@ Public Class frmServerMaintenance
             ' Waits at most one hour (3,600,000 ms). After that the worker ends and the flags are
             ' reset even if sfc is still running.
             p.WaitForExit(3600000)
+            p.Dispose()
             p = Nothing
 
 
