@@ -15,6 +15,7 @@ Public Class frmShutDown
             txtReason.Text = "Because Alex said so."
 
             ShowDialog(CallingForm)
+            bResult = True
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl)
