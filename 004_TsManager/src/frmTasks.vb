@@ -92,10 +92,13 @@ Public Class frmTasks
                 ' refresh was on.
                 If mbAutoRefresh Then Timer1.Enabled = False
                 If ConfirmYesOrNo("") Then
-                    For Each Item As ListViewItem In ListView1.SelectedItems
-                        Dim processToKill As Process = Process.GetProcessById(Item.Text)
-                        processToKill.Kill()
-                    Next
+                    Using server As Cassia.ITerminalServer = New Cassia.TerminalServicesManager().GetRemoteServer(frmMain.txtServer.Text)
+                        server.Open()
+                        For Each Item As ListViewItem In ListView1.SelectedItems
+                            Dim processToKill As Cassia.ITerminalServicesProcess = server.GetProcess(CInt(Item.Text))
+                            processToKill.Kill()
+                        Next
+                    End Using
                     Wait(1)
                     LoadList()
                 End If
@@ -103,6 +106,7 @@ Public Class frmTasks
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "KillProcessToolStripMenuItem_Click", ex.Message, Erl())
+            If mbAutoRefresh Then Timer1.Enabled = True
         End Try
     End Sub
 
@@ -179,9 +183,9 @@ Public Class frmTasks
 
     Private Sub KillAllIterationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KillAllIterationToolStripMenuItem.Click
         Try
-            ' Quotes are stripped from both values so they cannot end the quoted taskkill
+            ' Quotes are stripped from the values so they cannot end the quoted taskkill
             ' arguments early. The USERNAME filter limits the kill to this user's copies.
-            Dim sParms As String = "/F /T /IM """ & ListView1.SelectedItems.Item(0).SubItems(1).Text.Replace("""", "") & """ /FI ""USERNAME eq " & lblUserName.Text.Replace("""", "") & """"
+            Dim sParms As String = If(frmMain.txtServer.Text.Trim() = "", "", "/S """ & frmMain.txtServer.Text.Replace("""", "") & """ ") & "/F /T /IM """ & ListView1.SelectedItems.Item(0).SubItems(1).Text.Replace("""", "") & """ /FI ""USERNAME eq " & lblUserName.Text.Replace("""", "") & """"
 
             Dim sResults As String = ""
             If RunMyProcessAndReturnText("C:\Windows\System32\taskkill.exe", sParms, sResults, 5, False, "") Then

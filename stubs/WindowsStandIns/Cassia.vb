@@ -25,11 +25,14 @@ Namespace Cassia
         Inherits IDisposable
         Sub Open()
         Function GetSessions() As IList(Of ITerminalServicesSession)
+        Function GetProcess(processId As Integer) As ITerminalServicesProcess
     End Interface
 
     Public Interface ITerminalServicesProcess
         ReadOnly Property ProcessId As Integer
         ReadOnly Property ProcessName As String
+        ReadOnly Property UnderlyingProcess As Process
+        Sub Kill()
     End Interface
 
     Public Interface ITerminalServicesSession
@@ -76,6 +79,11 @@ Namespace Cassia
                 If sLine.Trim <> "" Then oList.Add(New SessionLine(Me, sLine))
             Next
             Return oList
+        End Function
+
+        ' A process of this machine, listed in a session or not.
+        Public Function GetProcess(processId As Integer) As ITerminalServicesProcess Implements ITerminalServer.GetProcess
+            Return New SessionProcess(Process.GetProcessById(processId))
         End Function
 
         Friend Function ReadLines() As List(Of String)
@@ -258,6 +266,15 @@ Namespace Cassia
                 Return msName
             End Get
         End Property
+        Public ReadOnly Property UnderlyingProcess As Process Implements ITerminalServicesProcess.UnderlyingProcess
+            Get
+                Return Process.GetProcessById(miId)
+            End Get
+        End Property
+
+        Public Sub Kill() Implements ITerminalServicesProcess.Kill
+            UnderlyingProcess.Kill()
+        End Sub
     End Class
 
 End Namespace
