@@ -25,9 +25,9 @@ Public Class frmWindowsExplorer
             ' Each hive has its own Try, so a missing key or value under the current user still
             ' lets the local machine value be deleted.
             Try
-                Dim rkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser
-                rkey = rkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
-                rkey.DeleteValue("LaunchTo")
+                Using rkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
+                    rkey.DeleteValue("LaunchTo")
+                End Using
             Catch ex As Exception
 
             End Try
@@ -35,9 +35,9 @@ Public Class frmWindowsExplorer
             Try
 
                 ' and here is local machine
-                Dim lkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine
-                lkey = lkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
-                lkey.DeleteValue("LaunchTo")
+                Using lkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
+                    lkey.DeleteValue("LaunchTo")
+                End Using
             Catch ex As Exception
 
             End Try
