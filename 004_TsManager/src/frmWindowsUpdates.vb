@@ -187,9 +187,11 @@ Public Class frmWindowsUpdates
         Try
 
             miReturnedResult = 0
-            ' With Wait True and no timeout, Shell blocks until cscript ends and returns zero
-            ' rather than a process ID.
-            miReturnedResult = Shell("cscript " & DoubleQuoteMyPath(msUpdateScriptFile), AppWinStyle.NormalFocus, True)
+            ' WaitForExit blocks until cscript ends, and its exit code is kept for the status label.
+            Using scriptProcess As Process = Process.Start("cscript", DoubleQuoteMyPath(msUpdateScriptFile))
+                scriptProcess.WaitForExit()
+                miReturnedResult = scriptProcess.ExitCode
+            End Using
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "RunUpdatesNow", ex.Message, Erl)
@@ -391,21 +393,23 @@ Public Class frmWindowsUpdates
     Private Sub RunAndReturn()
         Try
 
-            Dim thisProcess As New Process()
-            thisProcess.StartInfo.FileName = "powershell.exe"
-            thisProcess.StartInfo.Arguments = msPowerShellScript
-            thisProcess.StartInfo.RedirectStandardOutput = True
-            thisProcess.StartInfo.RedirectStandardError = True
-            thisProcess.StartInfo.UseShellExecute = False
-            thisProcess.StartInfo.CreateNoWindow = mbPowerShellShowWindow
-            thisProcess.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
-            thisProcess.Start()
-            miCurrentProcessID = thisProcess.Id
-            ' Both reads block until powershell.exe closes its streams, so this thread lives as
-            ' long as the script runs. The waiting loop in RunPowerShellScriptAndReturnResult
-            ' relies on that.
-            msPowerShellResult = thisProcess.StandardOutput.ReadToEnd()
-            msPowerShellError = thisProcess.StandardError.ReadToEnd()
+            Using thisProcess As New Process()
+                thisProcess.StartInfo.FileName = "powershell.exe"
+                thisProcess.StartInfo.Arguments = msPowerShellScript
+                thisProcess.StartInfo.RedirectStandardOutput = True
+                thisProcess.StartInfo.RedirectStandardError = True
+                thisProcess.StartInfo.UseShellExecute = False
+                thisProcess.StartInfo.CreateNoWindow = mbPowerShellShowWindow
+                thisProcess.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
+                thisProcess.Start()
+                miCurrentProcessID = thisProcess.Id
+                ' Both reads block until powershell.exe closes its streams, so this thread lives as
+                ' long as the script runs. The waiting loop in RunPowerShellScriptAndReturnResult
+                ' relies on that. The error stream is read alongside the output stream.
+                Dim errorReadTask As System.Threading.Tasks.Task(Of String) = thisProcess.StandardError.ReadToEndAsync()
+                msPowerShellResult = thisProcess.StandardOutput.ReadToEnd()
+                msPowerShellError = errorReadTask.Result
+            End Using
         Catch ex As Exception
             ' A failure to start the process is reported as error text, so the caller sees it as a
             ' step that produced errors.
@@ -416,6 +420,7 @@ Public Class frmWindowsUpdates
 
     Private Sub cmdWinUpdateViaPowerShell_Click(sender As Object, e As EventArgs) Handles cmdWinUpdateViaPowerShell.Click
 
+        If mbPowerShellUpdateIsRunning Then Exit Sub
         RunWindowsUpdatesUsingPowerShell(False)
 
     End Sub
@@ -424,25 +429,26 @@ Public Class frmWindowsUpdates
     Private Sub RunMyPowerShellScript()
         Try
             'Build Powershell
-            Dim powerShellPr As PowerShell = System.Management.Automation.PowerShell.Create
+            Using powerShellPr As PowerShell = System.Management.Automation.PowerShell.Create
 
-            ' Powershell Script
-            Dim scriptContents As New System.Text.StringBuilder()
+                ' Powershell Script
+                Dim scriptContents As New System.Text.StringBuilder()
 
-            scriptContents.AppendLine("$cert = (Get-PackageSource)")
+                scriptContents.AppendLine("$cert = (Get-PackageSource)")
 
-            'Add the script to the PowerShell object
-            powerShellPr.AddScript(scriptContents.ToString())
+                'Add the script to the PowerShell object
+                powerShellPr.AddScript(scriptContents.ToString())
 
-            'Execute the script
-            powerShellPr.Invoke()
+                'Execute the script
+                powerShellPr.Invoke()
 
-            ' Display the provider names
-            Dim Cert As Object = powerShellPr.Runspace.SessionStateProxy.GetVariable("cert")
+                ' Display the provider names
+                Dim Cert As Object = powerShellPr.Runspace.SessionStateProxy.GetVariable("cert")
 
-            For Each f As Object In Cert
-                Debug.Print(f.ProviderName)
-            Next
+                For Each f As Object In Cert
+                    Debug.Print(f.ProviderName)
+                Next
+            End Using
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "RunMyPowerShellScript", ex.Message, Erl())
