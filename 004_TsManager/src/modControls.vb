@@ -83,10 +83,9 @@ Module modControls
             For Each liView As ListViewItem In MyList.Items
                 If liView.SubItems(iRow).Text.Trim.ToUpper() = sText.Trim.ToUpper() Then
                     liView.Checked = True
-
+                    bFound = True
                 End If
             Next
-            bFound = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CheckListViewItemInListView", ex.Message, Erl())
         End Try
@@ -137,7 +136,9 @@ Module modControls
         bounds.Width = pListView.Columns(ColumnIndex).Width
 
         If ColumnIndex > 0 Then
-            bounds.X = bounds.X + pListView.Columns(ColumnIndex - 1).Width
+            For iPrevCol As Integer = 0 To ColumnIndex - 1
+                bounds.X = bounds.X + pListView.Columns(iPrevCol).Width
+            Next
         End If
 
         ProgressBarX.Parent = pListView
@@ -181,7 +182,7 @@ Module modControls
 
             ProgressBarX.Parent = pListView
             ProgressBarX.SetBounds(bounds.X, bounds.Y, bounds.Width, bounds.Height)
-            ProgressBarX.Minimum = 1
+            ProgressBarX.Minimum = 0
             ProgressBarX.Maximum = 100
             Dim lLeft As Long = 0
 
@@ -191,6 +192,7 @@ Module modControls
             ProgressBarX.Left = CInt(lLeft)
             ProgressBarX.Value = CInt(dValue)
             ProgressBarX.Visible = True
+            bRetVal = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "AddProgressBarToListView", ex.Message, Erl())
         End Try
