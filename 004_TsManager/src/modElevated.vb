@@ -90,6 +90,7 @@ Module modElevated
             End If
 
         Catch ex As Exception
+            WriteToErrorLog(msModuleName, "RunThisElevated", ex.Message, Erl())
 
         End Try
 
