@@ -44,7 +44,7 @@ Module modInternet
             'needed to get the site to not just turn down the request
             Using wc = New WebClient()
                 ServicePointManager.Expect100Continue = True
-                ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls
+                ServicePointManager.SecurityProtocol = ServicePointManager.SecurityProtocol Or SecurityProtocolType.Tls12
                 ServicePointManager.ServerCertificateValidationCallback = AddressOf ValidateRemoteCertificate
                 Dim webData As Byte() = wc.DownloadData(msExternalIpSiteUrl)
                 Dim utf8 As UTF8Encoding = New UTF8Encoding()
@@ -53,6 +53,8 @@ Module modInternet
             End Using
 
         Catch ex As Exception
+            msHoldForNow = ""
+            msExternalIP = ""
             WriteToErrorLog(msModuleName, "LoadSiteContents", ex.Message, Erl())
 
         End Try
