@@ -16,16 +16,18 @@ Module modServices
         RunProcessWithArgumentsAndReturnResults = False
         Try
             sReturnResult = ""
-            Dim oProc = New Process()
-            oProc.StartInfo.FileName = FilePathToRun
-            oProc.StartInfo.Arguments = sArguments
-            oProc.StartInfo.RedirectStandardOutput = True
-            oProc.StartInfo.RedirectStandardError = True
-            oProc.StartInfo.UseShellExecute = False
-            oProc.StartInfo.CreateNoWindow = bShowWindow
-            oProc.Start()
-            sReturnResult = oProc.StandardOutput.ReadToEnd()
-            sReturnErrors = oProc.StandardError.ReadToEnd()
+            Using oProc = New Process()
+                oProc.StartInfo.FileName = FilePathToRun
+                oProc.StartInfo.Arguments = sArguments
+                oProc.StartInfo.RedirectStandardOutput = True
+                oProc.StartInfo.RedirectStandardError = True
+                oProc.StartInfo.UseShellExecute = False
+                oProc.StartInfo.CreateNoWindow = Not bShowWindow
+                oProc.Start()
+                Dim oErrorsTask = oProc.StandardError.ReadToEndAsync()
+                sReturnResult = oProc.StandardOutput.ReadToEnd()
+                sReturnErrors = oErrorsTask.Result
+            End Using
             ' This test runs before the "None" substitution below, so it sees the real empty
             ' string.
             If sReturnErrors = "" Then
@@ -64,6 +66,7 @@ Module modServices
                 ' only starts after that.
                 sTextReturned = pProcess.StandardOutput.ReadToEnd
                 pProcess.WaitForExit(TimeOutInSeconds)
+                pProcess.Dispose()
                 pProcess = Nothing
                 RunMyProcessAndReturnText = True
             Catch ex As Exception
@@ -92,72 +95,73 @@ Module modServices
                 ' Start and stop wait up to 30 seconds. WaitForStatus throws when the time runs
                 ' out, and the outer Catch turns that into False.
                 Dim oTimeSpan As TimeSpan = TimeSpan.FromSeconds(30)
-                Dim MyService As New ServiceController(ServiceName)
-                ' An empty machine name leaves the controller on the local machine.
-                If Not sMachineName = "" Then MyService.MachineName = sMachineName
-                Select Case MyFunction
-                    ' sc.exe is the Windows Service Control utility; "binPath= " and "start= "
-                    ' need the space after the equals sign.
-                    Case ServiceFunction_enum.Install_e
-                        'sc create {service name} binpath= C:\Path.exe start= auto
-                        'sc config {ServiceName} obj= {accountname} password= {Password} ()
-                        Dim ScParameters As String = " create " & ServiceName & " binPath= " & sMyPath & " DisplayName= """ & IIf(sDisplayName = "", ServiceName, sDisplayName) & """ start= auto"
-                        Dim ScResults As String = ""
-                        If RunMyProcessAndReturnText(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\sc.exe", ScParameters, ScResults) Then
-                            ' sc output is upper-cased before the check, so "SUCCES" matches any
-                            ' casing of SUCCESS.
-                            If ScResults.ToUpper.Contains("SUCCES") Then
-                                Shell("sc.exe Description " & ServiceName & " """ & sDescription & """", AppWinStyle.NormalFocus, True)
+                Using MyService As New ServiceController(ServiceName)
+                    ' An empty machine name leaves the controller on the local machine.
+                    If Not sMachineName = "" Then MyService.MachineName = sMachineName
+                    Select Case MyFunction
+                        ' sc.exe is the Windows Service Control utility; "binPath= " and "start= "
+                        ' need the space after the equals sign.
+                        Case ServiceFunction_enum.Install_e
+                            'sc create {service name} binpath= C:\Path.exe start= auto
+                            'sc config {ServiceName} obj= {accountname} password= {Password} ()
+                            Dim ScParameters As String = " create " & ServiceName & " binPath= " & sMyPath & " DisplayName= """ & IIf(sDisplayName = "", ServiceName, sDisplayName) & """ start= auto"
+                            Dim ScResults As String = ""
+                            If RunMyProcessAndReturnText(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\sc.exe", ScParameters, ScResults) Then
+                                ' sc output is upper-cased before the check, so "SUCCES" matches any
+                                ' casing of SUCCESS.
+                                If ScResults.ToUpper.Contains("SUCCES") Then
+                                    Shell("sc.exe Description " & ServiceName & " """ & sDescription & """", AppWinStyle.NormalFocus, True)
 
-                                ' The account is changed only when both user name and password are
-                                ' given; otherwise the service keeps the account sc create gave
-                                ' it.
-                                If sUserName = "" Or sPassword = "" Then
+                                    ' The account is changed only when both user name and password are
+                                    ' given; otherwise the service keeps the account sc create gave
+                                    ' it.
+                                    If sUserName = "" Or sPassword = "" Then
 
+                                    Else
+                                        Shell("sc.exe config " & ServiceName & " obj= " & sUserName & " password= " & sPassword & "", AppWinStyle.Hide, True)
+                                        PowerShellSetExecutionPolicy()
+                                        ' A custom account also needs the right to log on as a
+                                        ' service, so it is granted right after the account is set.
+                                        AllowLogOnAsServiceText(sUserName)
+                                    End If
+                                    ' Success depends only on sc create; the results of the
+                                    ' description and account calls are not checked.
+                                    ServiceControl = True
                                 Else
-                                    Shell("sc.exe config " & ServiceName & " obj= " & sUserName & " password= " & sPassword & "", AppWinStyle.Hide, True)
-                                    PowerShellSetExecutionPolicy()
-                                    ' A custom account also needs the right to log on as a
-                                    ' service, so it is granted right after the account is set.
-                                    AllowLogOnAsServiceText(sUserName)
+                                    WriteToErrorLog(msModuleName, "ServiceControl", ScResults, Erl())
                                 End If
-                                ' Success depends only on sc create; the results of the
-                                ' description and account calls are not checked.
+                            Else
+                                WriteToErrorLog(msModuleName, "ServiceControl", "Failed to run SC.EXE", Erl())
+                            End If
+                        Case ServiceFunction_enum.Start_e
+                            ' A service that is already running counts as success without a start
+                            ' request.
+                            If MyService.Status = ServiceControllerStatus.Running Then
                                 ServiceControl = True
                             Else
-                                WriteToErrorLog(msModuleName, "ServiceControl", ScResults, Erl())
+                                MyService.Start()
+                                MyService.WaitForStatus(ServiceControllerStatus.Running, oTimeSpan)
                             End If
-                        Else
-                            WriteToErrorLog(msModuleName, "ServiceControl", "Failed to run SC.EXE", Erl())
-                        End If
-                    Case ServiceFunction_enum.Start_e
-                        ' A service that is already running counts as success without a start
-                        ' request.
-                        If MyService.Status = ServiceControllerStatus.Running Then
-                            ServiceControl = True
-                        Else
-                            MyService.Start()
-                            MyService.WaitForStatus(ServiceControllerStatus.Running, oTimeSpan)
-                        End If
-                        If MyService.Status = ServiceControllerStatus.Running Then ServiceControl = True
-                    Case ServiceFunction_enum.Stop_e
-                        If MyService.Status = ServiceControllerStatus.Stopped Then
-                            ServiceControl = True
-                        Else
-                            MyService.Stop()
-                            MyService.WaitForStatus(ServiceControllerStatus.Stopped, oTimeSpan)
-                            If MyService.Status = ServiceControllerStatus.Stopped Then ServiceControl = True
-                        End If
-                    Case ServiceFunction_enum.UnInstall_e
-                        ' The service must stop before deletion. This call passes no machine name,
-                        ' so the stop goes to the local machine.
-                        If ServiceControl(ServiceName, ServiceFunction_enum.Stop_e, CallingForm) Then
-                            Dim ScResults As String = ""
-                            If RunMyProcessAndReturnText(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\sc.exe", " delete " & ServiceName, ScResults) Then
-                                If ScResults.ToUpper.Contains("SUCCES") Then ServiceControl = True
+                            If MyService.Status = ServiceControllerStatus.Running Then ServiceControl = True
+                        Case ServiceFunction_enum.Stop_e
+                            If MyService.Status = ServiceControllerStatus.Stopped Then
+                                ServiceControl = True
+                            Else
+                                MyService.Stop()
+                                MyService.WaitForStatus(ServiceControllerStatus.Stopped, oTimeSpan)
+                                If MyService.Status = ServiceControllerStatus.Stopped Then ServiceControl = True
                             End If
-                        End If
-                End Select
+                        Case ServiceFunction_enum.UnInstall_e
+                            ' The service must stop before deletion. This call passes no machine name,
+                            ' so the stop goes to the local machine.
+                            If ServiceControl(ServiceName, ServiceFunction_enum.Stop_e, CallingForm) Then
+                                Dim ScResults As String = ""
+                                If RunMyProcessAndReturnText(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\sc.exe", " delete " & ServiceName, ScResults) Then
+                                    If ScResults.ToUpper.Contains("SUCCES") Then ServiceControl = True
+                                End If
+                            End If
+                    End Select
+                End Using
             Catch ex As Exception
                 WriteToErrorLog(msModuleName, "ServiceControl", ex.Message, Erl())
             End Try
@@ -286,7 +290,7 @@ Module modServices
                 If IsNumeric(oValue) Then
                     MakeZeroIfNull = oValue
                 Else
-                    If ValueIfNull <> "" Then
+                    If CStr(ValueIfNull) <> "" Then
                         MakeZeroIfNull = ValueIfNull
                     End If
                 End If
