@@ -143,10 +143,10 @@ Module modTsManager
                 For Each session As ITerminalServicesSession In server.GetSessions()
                     If session.SessionId = SessionID Then
                         For Each proc As ITerminalServicesProcess In session.GetProcesses
-                            ' If a process ends before it is read, GetProcessById throws. The
+                            ' If a process ends before it is read, UnderlyingProcess throws. The
                             ' function then returns False, and the totals keep whatever was added
                             ' so far.
-                            Dim p As Process = Process.GetProcessById(proc.ProcessId)
+                            Dim p As Process = proc.UnderlyingProcess
                             MemoryUsed = MemoryUsed + p.WorkingSet64
                             PageUsed = PageUsed + p.PagedMemorySize64
                             p = Nothing
