@@ -22,9 +22,11 @@ Partial Public Class frmMain2
             oProcess.StartInfo.CreateNoWindow = True
             oProcess.Start()
 
-            ' Standard output is read to the end before standard error is read.
+            ' Standard error is read alongside standard output, so neither pipe fills and stalls
+            ' the child.
+            Dim tErrors As System.Threading.Tasks.Task(Of String) = oProcess.StandardError.ReadToEndAsync()
             sReturnResult = oProcess.StandardOutput.ReadToEnd
-            sReturnErrors = oProcess.StandardError.ReadToEnd
+            sReturnErrors = tErrors.Result
 
             ' Any text on standard error counts as failure, even when standard output also holds a
             ' result.

@@ -123,8 +123,9 @@ Module modMy_functions
             oProcess.StartInfo.UseShellExecute = False
             oProcess.StartInfo.CreateNoWindow = True
             oProcess.Start()
+            Dim tErrors As Threading.Tasks.Task(Of String) = oProcess.StandardError.ReadToEndAsync()
             sReturnResult = oProcess.StandardOutput.ReadToEnd
-            sReturnErrors = oProcess.StandardError.ReadToEnd
+            sReturnErrors = tErrors.Result
             funcProc = (sReturnErrors = "")
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "RunAndReturnResultOrError", sExecutableFullPath & ": " & ex.Message, Erl())

@@ -244,8 +244,9 @@ Module modPowerShell
 
             proc.Start()
 
+            Dim tErrors As System.Threading.Tasks.Task(Of String) = proc.StandardError.ReadToEndAsync()
             sReturnResult = proc.StandardOutput.ReadToEnd()
-            sReturnErrors = proc.StandardError.ReadToEnd()
+            sReturnErrors = tErrors.Result
 
             ' Success means only that nothing was written to standard error. The exit code is
             ' not checked.
