@@ -119,6 +119,7 @@ Public Class frmMTU
                 Dim li As ListViewItem = New ListViewItem()
 
                 Dim properties As IPInterfaceProperties = networkAdaptor.GetIPProperties
+                If properties.GetIPv4Properties Is Nothing Then Continue For
                 ' Subitem order must match the MTU, Name and IP columns, because other handlers
                 ' read the name from SubItems(1).
                 li.Text = properties.GetIPv4Properties.Mtu.ToString

@@ -30,8 +30,10 @@ Public Class frmOverview
             Me.Show()
             ' Reads processor 0 only. If the key or value is missing, the exception skips every
             ' load after it.
-            lblCPUName.Text = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("ProcessorNameString").ToString.Trim
-            lblCpuID.Text = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("Identifier").ToString.Trim
+            Using oCpuKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0")
+                lblCPUName.Text = oCpuKey.GetValue("ProcessorNameString").ToString.Trim
+                lblCpuID.Text = oCpuKey.GetValue("Identifier").ToString.Trim
+            End Using
             ReadMemory()
             DisplayMemory()
             ReadLocalDrives()
@@ -358,38 +360,39 @@ Public Class frmOverview
             lstProcesses.SuspendLayout()
             lstProcesses.Items.Clear()
             dTemp = 0
-            Dim searcher As New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_PerfFormattedData_PerfProc_Process")
+            Using searcher As New Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_PerfFormattedData_PerfProc_Process")
+                Using results As ManagementObjectCollection = searcher.Get()
+                    For Each queryObj As ManagementObject In results
+                        Dim dValue As Double = MakeZeroIfNull(queryObj("PercentProcessorTime"), "")
+                        ' Only processes with nonzero processor time are listed. The _Total instance also
+                        ' passes this test.
+                        If dValue > 0 Then
+                            Dim iTemp As New ListViewItem
+                            iTemp.Text = queryObj("IDProcess")
+                            iTemp.SubItems.Add(queryObj("Name"))
 
-            For Each queryObj As ManagementObject In searcher.Get()
-                Dim dValue As Double = MakeZeroIfNull(queryObj("PercentProcessorTime"), "")
-                ' Only processes with nonzero processor time are listed. The _Total instance also
-                ' passes this test.
-                If dValue > 0 Then
-                    Dim iTemp As New ListViewItem
-                    iTemp.Text = queryObj("IDProcess")
-                    iTemp.SubItems.Add(queryObj("Name"))
-
-                    iTemp.SubItems.Add("")
-                    dTemp = MakeZeroIfNull(queryObj("PercentProcessorTime"), "")
-                    ' Pads the raw value to six digits so that sorting column 3 as text matches
-                    ' numeric order. For example, 37 becomes "000037". Values longer than six
-                    ' digits lose their leading digits.
-                    Dim sBuff As String = "00000000" & queryObj("PercentProcessorTime")
-                    iTemp.SubItems.Add(sBuff.Substring(sBuff.Length - 6))
-                    ' Each listed row runs one WMI query and one full process enumeration, all on
-                    ' the UI thread.
-                    iTemp.SubItems.Add(GetCommandLineOfProcess(CLng(iTemp.Text)))
-                    FillInTheBlanks(iTemp)
-                    lstProcesses.Items.Add(iTemp)
-                End If
-            Next
+                            iTemp.SubItems.Add("")
+                            dTemp = MakeZeroIfNull(queryObj("PercentProcessorTime"), "")
+                            ' Pads the raw value to six digits so that sorting column 3 as text matches
+                            ' numeric order. For example, 37 becomes "000037". Values longer than six
+                            ' digits lose their leading digits.
+                            Dim sBuff As String = "00000000" & queryObj("PercentProcessorTime")
+                            iTemp.SubItems.Add(sBuff.Substring(sBuff.Length - 6))
+                            ' Each listed row runs one WMI query and one full process enumeration, all on
+                            ' the UI thread.
+                            iTemp.SubItems.Add(GetCommandLineOfProcess(CLng(iTemp.Text)))
+                            FillInTheBlanks(iTemp)
+                            lstProcesses.Items.Add(iTemp)
+                        End If
+                    Next
+                End Using
+            End Using
 
             lstProcesses.ResumeLayout()
             SortMyListViewByColumn(lstProcesses, 3, False, True)
             ' Runs after the sort. Column 3 is rewritten from raw counter values to shares of
             ' _Total, and the rows keep the order of the raw values.
             RecalculateTheList()
-            searcher = Nothing
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheList", ex.Message, Erl())
         Finally
