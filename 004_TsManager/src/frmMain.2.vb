@@ -346,7 +346,7 @@ Partial Public Class frmMain
                     ' sessions are not touched.
                     For Each oItem As ListViewItem In ListView1.Items
                         If oItem.Selected Then
-                            If DisconnectUser(oItem.SubItems.Item(0).Text, txtServer.Text) Then
+                            If DisconnectUser(oItem.SubItems.Item(col_enum.Session_e).Text, txtServer.Text) Then
 
                             Else
                                 Exit For
@@ -368,7 +368,7 @@ Partial Public Class frmMain
                     ' Stops at the first failed log-off; later selected sessions keep running.
                     For Each oItem As ListViewItem In ListView1.Items
                         If oItem.Selected Then
-                            If LogOffUser(oItem.SubItems.Item(0).Text, txtServer.Text) Then
+                            If LogOffUser(oItem.SubItems.Item(col_enum.Session_e).Text, txtServer.Text) Then
 
                             Else
                                 Exit For
@@ -393,7 +393,7 @@ Partial Public Class frmMain
                 If frmTextToSend.LoadTheForm(sMessageToSend, Me) Then
                     For Each oItem As ListViewItem In ListView1.Items
                         If oItem.Selected Then
-                            If SendMessageToUser(oItem.SubItems.Item(0).Text, txtServer.Text, sMessageToSend) Then
+                            If SendMessageToUser(oItem.SubItems.Item(col_enum.Session_e).Text, txtServer.Text, sMessageToSend) Then
 
                             Else
                                 Exit For
@@ -412,7 +412,7 @@ Partial Public Class frmMain
         Try
             ' Only the first selected row is used; with nothing selected the index fails and the
             ' Catch logs it.
-            If frmTasks.LoadTheForm(ListView1.SelectedItems(0).Text, Me, ListView1.SelectedItems(0).SubItems(1).Text) Then
+            If frmTasks.LoadTheForm(ListView1.SelectedItems(0).Text, Me, ListView1.SelectedItems(0).SubItems(col_enum.UserName_e).Text) Then
 
             End If
         Catch ex As Exception

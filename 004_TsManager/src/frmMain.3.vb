@@ -17,19 +17,19 @@ Partial Public Class frmMain
             ' Column 4 decides the state for all eight columns: any width above 0 hides them all,
             ' and 0 shows them all at 150. The ListView needs at least 16 columns. With fewer, the
             ' exception is logged and the columns set before it keep their new width.
-            If ListView1.Columns(4).Width > 0 Then
+            If ListView1.Columns(col_enum.ClientBuildNumber_e).Width > 0 Then
                 iWidth = 0
             Else
                 iWidth = 150
             End If
-            ListView1.Columns(4).Width = iWidth
-            ListView1.Columns(5).Width = iWidth
-            ListView1.Columns(9).Width = iWidth
-            ListView1.Columns(10).Width = iWidth
-            ListView1.Columns(11).Width = iWidth
-            ListView1.Columns(12).Width = iWidth
-            ListView1.Columns(14).Width = iWidth
-            ListView1.Columns(15).Width = iWidth
+            ListView1.Columns(col_enum.ClientBuildNumber_e).Width = iWidth
+            ListView1.Columns(col_enum.ClientDisplay_e).Width = iWidth
+            ListView1.Columns(col_enum.CurrentTime_e).Width = iWidth
+            ListView1.Columns(col_enum.DisconnectTime_e).Width = iWidth
+            ListView1.Columns(col_enum.DomainName_e).Width = iWidth
+            ListView1.Columns(col_enum.LastInputTime_e).Width = iWidth
+            ListView1.Columns(col_enum.Server_e).Width = iWidth
+            ListView1.Columns(col_enum.UserAccount_e).Width = iWidth
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "ShowColumnsToolStripMenuItem_Click", ex.Message, Erl)

@@ -124,11 +124,11 @@ Partial Public Class frmMain
         Try
             If ListView1.Items.Count > 0 Then
                 For Each oLI As ListViewItem In ListView1.Items
-                    ' SubItems(2) must be the session-state column that LoadList fills. The match
+                    ' SubItems(col_enum.State_e) must be the session-state column that LoadList fills. The match
                     ' is exact and case-sensitive against "Disconnected", so the wording LoadList
                     ' writes has to stay identical. A row with fewer than three subitems throws,
                     ' and the empty Catch then stops the loop with earlier rows already changed.
-                    If oLI.SubItems(2).Text = "Disconnected" Then
+                    If oLI.SubItems(col_enum.State_e).Text = "Disconnected" Then
                         oLI.Selected = True
                     Else
                         oLI.Selected = False
@@ -146,7 +146,7 @@ Partial Public Class frmMain
                     ' This is the reverse of the selection above. Every row whose state is not
                     ' exactly "Disconnected" gets selected, including rows with any other state
                     ' text.
-                    If oLI.SubItems(2).Text = "Disconnected" Then
+                    If oLI.SubItems(col_enum.State_e).Text = "Disconnected" Then
                         oLI.Selected = False
                     Else
                         oLI.Selected = True

@@ -352,7 +352,7 @@ Partial Public Class frmMain
     Private Sub BroseUserFolder(ByVal WhatFolder As FolderToGet_enum)
         If ListView1.SelectedItems.Count > 0 Then
             ' The second column of the first selected row is passed as the user to look up.
-            Dim sPath As String = GetUsersFolderFromRegistry(ListView1.SelectedItems.Item(0).SubItems(1).Text, WhatFolder)
+            Dim sPath As String = GetUsersFolderFromRegistry(ListView1.SelectedItems.Item(0).SubItems(col_enum.UserName_e).Text, WhatFolder)
             ' Nothing happens when no row is selected or when the folder is missing.
             If IO.Directory.Exists(sPath) Then
                 ' The access prompt is answered before the folder opens, so any rights change
