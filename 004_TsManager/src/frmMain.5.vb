@@ -371,13 +371,13 @@ Partial Public Class frmMain
         Handles CommandPromptUserLevelToolStripMenuItem.Click
 
         Try
-            Dim cp_args As New Process
-            cp_args.StartInfo.FileName = "c:\windows\system32\cmd.exe"
-            cp_args.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            cp_args.StartInfo.WorkingDirectory = "C:\"
-            cp_args.StartInfo.Arguments = ""
+            Dim oCmdProcess As New Process
+            oCmdProcess.StartInfo.FileName = "c:\windows\system32\cmd.exe"
+            oCmdProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            oCmdProcess.StartInfo.WorkingDirectory = "C:\"
+            oCmdProcess.StartInfo.Arguments = ""
 
-            StartLimited(cp_args.StartInfo)
+            StartLimited(oCmdProcess.StartInfo)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CommandPromptUserLevelToolStripMenuItem_Click", ex.Message, Erl)
         End Try

@@ -68,8 +68,8 @@ Partial Public Class frmMain2
                         ' characters makes Substring throw, which ends the whole loop.
                         If currLine.Substring(0, 23).Trim = "USERNAME" Then
                         Else
-                            Dim tmpQueryUseCommand As New QueryUser
-                            With tmpQueryUseCommand
+                            Dim oQueryUser As New QueryUser
+                            With oQueryUser
                                 ' Every parsed row is stamped with the time of this query.
                                 .LastCheck = Now
                                 .UserName = currLine.Substring(0, 23).Trim
@@ -81,7 +81,7 @@ Partial Public Class frmMain2
                                 .IdelTime = currLine.Substring(54, 11).Trim
                                 .LogonTime = currLine.Substring(65).Trim
                             End With
-                            AddUserQueryToArray(tmpQueryUseCommand)
+                            AddUserQueryToArray(oQueryUser)
                         End If
                     End If
                 Next

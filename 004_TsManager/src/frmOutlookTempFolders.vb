@@ -158,17 +158,17 @@ Public Class frmOutlookTempFolders
             Dim sReg As String = GetUsersRegistryKey()
 
             If sReg <> "" Then
-                Dim arrfk As String() = sReg.Split(vbCrLf)
-                If arrfk.Length > 0 Then
-                    For Each sItem As String In arrfk
+                Dim asLines As String() = sReg.Split(vbCrLf)
+                If asLines.Length > 0 Then
+                    For Each sItem As String In asLines
                         ' Only lines longer than 30 characters become rows. Each row must be ID,
                         ' tab, name. The ID goes into the zero-width ID column, and a line with no
-                        ' tab makes arrfk2(1) throw, which ends the whole load.
+                        ' tab makes asFields(1) throw, which ends the whole load.
                         If sItem.Length > 30 Then
-                            Dim arrfk2 As String() = sItem.Split(vbTab)
+                            Dim asFields As String() = sItem.Split(vbTab)
                             Dim Item As New ListViewItem
-                            Item.Text = arrfk2(0)
-                            Item.SubItems.Add(arrfk2(1))
+                            Item.Text = asFields(0)
+                            Item.SubItems.Add(asFields(1))
                             Item.SubItems.Add("")
                             Item.SubItems.Add("")
                             ListView1.Items.Add(Item)

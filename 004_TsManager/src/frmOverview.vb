@@ -132,10 +132,10 @@ Public Class frmOverview
         Try
             ' These counters count IPv4 datagrams per second, not bytes. "Downloading" shows
             ' Datagrams Received/sec and "Uploading" shows Datagrams Sent/sec.
-            Dim fSent As Single = pcNetworkDownload.NextValue()
-30:         Dim fRecieved As Single = pcNetworkUpload.NextValue()
+            Dim fDownload As Single = pcNetworkDownload.NextValue()
+30:         Dim fUpload As Single = pcNetworkUpload.NextValue()
             Dim s As String = "External IP: " & GetExternalIPFromZaldatia() & "           Activity:  "
-            s &= "Downloading: " & FormatNumber(Math.Round(fSent, 1), 1, , , True) & ", Uploading: " & FormatNumber(Math.Round(fRecieved, 1), 1, , , True)
+            s &= "Downloading: " & FormatNumber(Math.Round(fDownload, 1), 1, , , True) & ", Uploading: " & FormatNumber(Math.Round(fUpload, 1), 1, , , True)
             lblNetworkInfo.Text = s
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "TimerNetwork_Tick", ex.Message, Erl())
@@ -419,7 +419,6 @@ Public Class frmOverview
     End Function
     Private Sub FillInTheBlanks(ByRef li As ListViewItem)
         Try
-            Dim Temp As New Processes_class
             Dim sProcList() As Process = Process.GetProcesses()
             For Each proc As Process In sProcList
                 If proc.Id = 0 AndAlso li.Text = "0" Then

@@ -83,9 +83,6 @@ Public Class QueryUser
     Public LogonTime As String = ""
 End Class
 
-Public Class Processes_class
-End Class
-
 Module modMy_functions
     Private msModuleName As String = "modMy_functions"
 
