@@ -1,4 +1,4 @@
-' TsManager jobs J16-J26 (tsmanager-jobs.md sections D and E): Windows configuration changes made
+' TsManager's Windows configuration changes made
 ' through the registry and Windows commands, and the Windows Update forms, service and tasks.
 Imports Microsoft.Win32
 Imports Microsoft.Win32.TaskScheduler
@@ -15,9 +15,8 @@ Public Class TsConfigurationTests
 
     Private ReadOnly moRestore As New List(Of Action)
 
-    ' ---- J16 ----
     <Fact>
-    Public Sub PowerAndPolicyCommands_J16()
+    Public Sub PowerAndPolicyCommands()
         Dim frm As TsManager.frmMain = MainForm()
         Dim sBatch As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\AddGPO.bat"
         Try
@@ -36,9 +35,8 @@ Public Class TsConfigurationTests
         End Try
     End Sub
 
-    ' ---- J17 ----
     <Fact>
-    Public Sub EnableTls12_J17()
+    Public Sub EnableTls12()
         Dim sKey As String = HKLM & "SYSTEM\CurrentControlSet\Control\SecurityProviders\SCHANNEL\Protocols\TLS 1.2\"
         Keep(sKey & "Client", "Enabled", "DisabledByDefault")
         Keep(sKey & "Server", "Enabled", "DisabledByDefault")
@@ -49,9 +47,8 @@ Public Class TsConfigurationTests
         Next
     End Sub
 
-    ' ---- J18 ----
     <Fact>
-    Public Sub BitLockerWithoutTpm_J18()
+    Public Sub BitLockerWithoutTpm()
         Dim sKey As String = HKLM & "SOFTWARE\Policies\Microsoft\FVE"
         Dim asNames() As String = {"UseAdvancedStartup", "EnableBDEWithNoTPM", "UseTPM", "UseTPMPIN", "UseTPMKey", "UseTPMKeyPIN"}
         Keep(sKey, asNames)
@@ -67,9 +64,8 @@ Public Class TsConfigurationTests
         Assert.True(WaitForLog("control /name Microsoft.BitLockerDriveEncryption", 5))
     End Sub
 
-    ' ---- J19 ----
     <Fact>
-    Public Sub HideADrive_J19()
+    Public Sub HideADrive()
         Keep(msNoDrives, "NoDrives")
         DeleteValue(msNoDrives, "NoDrives")
         Dim frm As TsManager.frmMain = MainForm()
@@ -105,9 +101,8 @@ Public Class TsConfigurationTests
         Assert.Equal(2, lsBoxes.Count)
     End Sub
 
-    ' ---- J20 ----
     <Fact>
-    Public Sub ExplorerFlagsShakeSecondsAndAccessKeys_J20()
+    Public Sub ExplorerFlagsShakeSecondsAndAccessKeys()
         Dim sKeyboard As String = HKCU & "Control Panel\Accessibility\Keyboard Preference"
         Keep(msAdvanced, "DisallowShaking", "ShowSecondsInSystemClock")
         Keep(sKeyboard, "On")
@@ -132,7 +127,7 @@ Public Class TsConfigurationTests
     End Sub
 
     <Fact>
-    Public Sub ExplorerStartFolder_J20()
+    Public Sub ExplorerStartFolder()
         Dim sMachine As String = HKLM & "Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced"
         Keep(msAdvanced, "LaunchTo")
         Keep(sMachine, "LaunchTo")
@@ -160,7 +155,7 @@ Public Class TsConfigurationTests
     End Sub
 
     <Fact>
-    Public Sub MyLookSavesAndReadsBack_J20()
+    Public Sub MyLookSavesAndReadsBack()
         Dim sIcons As String = HKCU & "Software\Microsoft\Windows\CurrentVersion\Explorer\HideDesktopIcons\"
         Dim sComputer As String = "{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
         Dim sChrome As String = HKCU & "Software\Policies\Google\Chrome\Recommended"
@@ -210,9 +205,8 @@ Public Class TsConfigurationTests
         TsManager.My.MyProject.Forms.frmMyLook = Nothing
     End Sub
 
-    ' ---- J21 ----
     <Fact>
-    Public Sub PasswordlessSignIn_J21()
+    Public Sub PasswordlessSignIn()
         Dim sKey As String = HKLM & "SOFTWARE\Microsoft\Windows NT\CurrentVersion\PasswordLess\Device"
         Keep(sKey, "DevicePasswordLessBuildVersion")
         ClearLog()
@@ -224,9 +218,8 @@ Public Class TsConfigurationTests
         Assert.True(PumpUntil(Function() LogLines().Count(Function(s) s.StartsWith("netplwiz.exe")) = 2, 5))
     End Sub
 
-    ' ---- J22 ----
     <Fact>
-    Public Sub OneOffRegistryAndShellFixes_J22()
+    Public Sub OneOffRegistryAndShellFixes()
         Dim sChrome As String = HKLM & "SOFTWARE\Policies\Google\Chrome"
         Dim sRdp As String = HKLM & "SOFTWARE\Policies\Microsoft\Windows NT\Terminal Services\Client"
         Dim sPcc As String = HKLM & "Software\clechasseur\PathCopyCopy"
@@ -266,9 +259,8 @@ Public Class TsConfigurationTests
         End Try
     End Sub
 
-    ' ---- J23 ----
     <Fact>
-    Public Sub RemoveStoreApp_J23()
+    Public Sub RemoveStoreApp()
         ' powershell.exe is started by its Windows path, which fails here and is logged; the user is told.
         Dim iLog As Integer = ErrorLogText().Length
         Assert.Single(Answering("OK", Sub() MainForm().MicrosoftXboxToolStripMenuItem.PerformClick()))
@@ -276,9 +268,8 @@ Public Class TsConfigurationTests
         Assert.Contains("powershell.exe", ErrorLogText().Substring(iLog))
     End Sub
 
-    ' ---- J24 ----
     <Fact>
-    Public Sub WindowsUpdatesFormShowsAndChangesTheService_J24()
+    Public Sub WindowsUpdatesFormShowsAndChangesTheService()
         Keep(msWuauserv, "Start", "StandInStatus")
         SetFlushed(msWuauserv, "Start", 3)
         SetFlushed(msWuauserv, "StandInStatus", 1)
@@ -305,7 +296,7 @@ Public Class TsConfigurationTests
     End Sub
 
     <Fact>
-    Public Sub WindowsUpdatesFormRunsTheUpdates_J24()
+    Public Sub WindowsUpdatesFormRunsTheUpdates()
         Keep(msWuauserv, "Start", "StandInStatus")
         SetFlushed(msWuauserv, "Start", 4)
         SetFlushed(msWuauserv, "StandInStatus", 1)
@@ -338,9 +329,8 @@ Public Class TsConfigurationTests
         End Try
     End Sub
 
-    ' ---- J25 ----
     <Fact>
-    Public Sub WeeklyUpdateScriptTasks_J25()
+    Public Sub WeeklyUpdateScriptTasks()
         Dim frm As TsManager.frmMain = MainForm()
         Dim sScript As String = TsManager.gsAppPath & "\UShort.vbs"
         Dim asTasks() As String = {"\Zaldatia\Scheduled_Win_Updates", "\Zaldatia\Scheduled_Updates_Reboot"}
@@ -366,9 +356,8 @@ Public Class TsConfigurationTests
         Assert.All(asTasks, Sub(s) Assert.Null(oTasks.GetTask(s)))
     End Sub
 
-    ' ---- J26 ----
     <Fact>
-    Public Sub DisableWindowsUpdateForm_J26()
+    Public Sub DisableWindowsUpdateForm()
         Keep(msWuauserv, "Start", "StandInStatus")
         Keep(msAU, "AUOptions", "NoAutoUpdate", "ScheduledInstallDay", "ScheduledInstallEveryWeek", "ScheduledInstallTime")
         Dim sTask As String = "\Microsoft\Windows\WindowsUpdate\Scheduled Start"
@@ -415,7 +404,7 @@ Public Class TsConfigurationTests
     End Sub
 
     <Fact>
-    Public Sub OtherWindowsUpdateItems_J26()
+    Public Sub OtherWindowsUpdateItems()
         Dim frm As TsManager.frmMain = MainForm()
         Dim iLog As Integer = ErrorLogText().Length
         ' A Settings URI and control.exe by its Windows path can't be started here: both are logged.

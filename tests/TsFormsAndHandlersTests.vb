@@ -1,5 +1,5 @@
-' TsManager: the forms its menus open (issue 5) and the menu items joined to handlers, with the
-' slips mended (issue 7); each test goes through the item of the program's own main window.
+' TsManager: the forms its menus open and the menu items joined to handlers, with the slips
+' mended; each test goes through the item of the program's own main window.
 Imports Microsoft.Win32
 
 <Collection("TsManager")>
@@ -7,7 +7,7 @@ Public Class TsFormsAndHandlersTests
     Private Const msUserListKey As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon\SpecialAccounts\UserList"
     Private Const msLayersKey As String = "Software\Microsoft\Windows NT\CurrentVersion\AppCompatFlags\Layers"
 
-    ' ---- issue 5: the new forms ----
+    ' ---- the new forms ----
 
     <Fact>
     Public Sub SendMessage_SendsTheTextOnOK_AndNothingOnCancel()
@@ -265,7 +265,7 @@ Public Class TsFormsAndHandlersTests
         End Try
     End Sub
 
-    ' ---- issue 7: the menu items joined to handlers ----
+    ' ---- the menu items joined to handlers ----
 
     <Fact>
     Public Sub AppsInStartupItems_OpenTheStartupAppsSettingsPage()
@@ -468,7 +468,7 @@ Public Class TsFormsAndHandlersTests
         Assert.Contains("Bob Jones," & vbTab & "bjones", asLines)
     End Sub
 
-    ' ---- issue 7: the slips in messages ----
+    ' ---- the slips in messages ----
 
     <Fact>
     Public Sub GRResetEvalAndExternalIPCheck_NameTheirOwnPrograms()

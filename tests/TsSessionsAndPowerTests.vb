@@ -1,5 +1,5 @@
-' TsManager jobs J1-J6 (Remote Desktop sessions) and J7-J11 (this PC: session, power, auto-start,
-' shortcuts), each run from the real main form's menu items, and the rules they rest on.
+' TsManager's Remote Desktop sessions and this PC's session, power, auto-start and shortcuts,
+' each run from the real main form's menu items, and the rules they rest on.
 Imports Microsoft.Win32
 
 <Collection("TsManager")>
@@ -20,9 +20,9 @@ Public Class TsSessionsTests
         Return frm.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = sUser)
     End Function
 
-    ' J1: the list, its count, a selection by state and the memory column.
+    ' The list, its count, a selection by state and the memory column.
     <Fact>
-    Public Sub J1_SessionListShowsUserSessions()
+    Public Sub SessionListShowsUserSessions()
         Try
             Dim frm = Listed(Session(2, "alice", "Active", Process.GetCurrentProcess.Id.ToString), Session(3, "bob", "Disconnected"),
                              Session(4, "", "Listening"))
@@ -49,10 +49,10 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J1 rule: the refresh timer patches rows in place while the count stays (the selection
+    ' The refresh timer patches rows in place while the count stays (the selection
     ' stays), and rebuilds the list when the count changes.
     <Fact>
-    Public Sub J1_AutoRefreshPatchesSameCountAndRebuildsOnNewCount()
+    Public Sub AutoRefreshPatchesSameCountAndRebuildsOnNewCount()
         Dim frm = MainForm()
         Try
             frm.cboRefreshRate.SelectedIndex = 0
@@ -72,9 +72,9 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J1 error path: no sessions file is a server without sessions, not an error.
+    ' No sessions file is a server without sessions, not an error.
     <Fact>
-    Public Sub J1_MissingSessionsFileGivesAnEmptyList()
+    Public Sub MissingSessionsFileGivesAnEmptyList()
         Dim frm = MainForm()
         Dim iLog As Integer = ErrorLogText().Length
         Try
@@ -89,9 +89,9 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J2: Disconnect, Send Message and Log OFF on the selected sessions.
+    ' Disconnect, Send Message and Log OFF on the selected sessions.
     <Fact>
-    Public Sub J2_DisconnectMessageAndLogOffSelectedSessions()
+    Public Sub DisconnectMessageAndLogOffSelectedSessions()
         Dim sMessages As String = SessionsFile & ".messages"
         File.Delete(sMessages)
         Try
@@ -119,9 +119,9 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J3: Show Running Tasks lists the session's processes; Kill ends the selected one.
+    ' Show Running Tasks lists the session's processes; Kill ends the selected one.
     <Fact>
-    Public Sub J3_ShowRunningTasksAndKillOne()
+    Public Sub ShowRunningTasksAndKillOne()
         Dim pSleep As Process = Process.Start("sleep", "300")
         Try
             Dim frm = Listed(Session(2, "alice", "Active", pSleep.Id.ToString), Session(3, "bob", "Disconnected"))
@@ -152,10 +152,10 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J4: Browse User Folder > Desktop finds the user's folder in the registry and asks for access;
+    ' Browse User Folder > Desktop finds the user's folder in the registry and asks for access;
     ' Mono cannot hand a folder to the desktop (Process.Start fails at that last call).
     <Fact>
-    Public Sub J4_BrowseUserDesktopFolder()
+    Public Sub BrowseUserDesktopFolder()
         Const sSid As String = "S-1-5-21-777-1001"
         Const sProfiles As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList"
         Dim sDesktop As String = Path.Combine(Path.GetTempPath, "tsa-alice-desktop")
@@ -181,10 +181,10 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J5: Task Killer by Name offers the listed users and kills the named task for one of them
+    ' Task Killer by Name offers the listed users and kills the named task for one of them
     ' (taskkill.exe is a Windows path here: the call fails and is logged with its arguments).
     <Fact>
-    Public Sub J5_KillTaskByNameForOneUser()
+    Public Sub KillTaskByNameForOneUser()
         Dim frm = MainForm()
         Dim iLog As Integer = ErrorLogText().Length
         frm.TaskKillerByNameToolStripMenuItem.PerformClick()
@@ -207,10 +207,10 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' J6: the Terminal Server items reach mmc/licmgr (Windows paths, logged) and open the user-mode
+    ' The Terminal Server items reach mmc/licmgr (Windows paths, logged) and open the user-mode
     ' and RDP-logon forms, which poll change.exe.
     <Fact>
-    Public Sub J6_TerminalServerAdministration()
+    Public Sub TerminalServerAdministration()
         Dim frm = MainForm()
         ClearLog()
         frm.ToolStripMenuItem14.PerformClick()
@@ -268,9 +268,9 @@ Public Class TsPowerTests
         Return Nothing
     End Function
 
-    ' J7: Lock, Log Off, Exit, Lock and Close, and the Delayed Log Off program (001, beside TsManager).
+    ' Lock, Log Off, Exit, Lock and Close, and the Delayed Log Off program (001, beside TsManager).
     <Fact>
-    Public Sub J7_LockLogOffAndExit()
+    Public Sub LockLogOffAndExit()
         Dim frm = MainForm()
         Dim iClosing As Integer = 0
         Dim cancel As FormClosingEventHandler = Sub(s, e)
@@ -319,10 +319,10 @@ Public Class TsPowerTests
                 End Sub)
     End Sub
 
-    ' J7: Log Off In (Delayed) counts down in the status bar, Remove stops it, and at zero the
+    ' Log Off In (Delayed) counts down in the status bar, Remove stops it, and at zero the
     ' main form's Timer1 logs off once. Timer1 is sped up so a minute passes in about a second.
     <Fact>
-    Public Sub J7_DelayedLogOffCountsDownThenLogsOffOnce()
+    Public Sub DelayedLogOffCountsDownThenLogsOffOnce()
         Dim frm = MainForm()
         ClearLog()
         Try
@@ -343,9 +343,9 @@ Public Class TsPowerTests
         End Try
     End Sub
 
-    ' J8: Restart Windows Force after two confirmations; the Shutdown GUI's shut down and abort.
+    ' Restart Windows Force after two confirmations; the Shutdown GUI's shut down and abort.
     <Fact>
-    Public Sub J8_RestartAndShutdownGui()
+    Public Sub RestartAndShutdownGui()
         Dim frm = MainForm()
         ClearLog()
         Assert.Equal(2, Answering("Yes", Sub() frm.RestartWindowsForceToolStripMenuItem.PerformClick()).Count)
@@ -367,10 +367,10 @@ Public Class TsPowerTests
         Assert.True(WaitForLog("shutdown /a", 5))
     End Sub
 
-    ' J8 rules: a "No" at either confirmation, a delay that is no number or a name with a space
+    ' A "No" at either confirmation, a delay that is no number or a name with a space
     ' shuts nothing down.
     <Fact>
-    Public Sub J8_NoShutdownWithoutConfirmationOrWithBadInput()
+    Public Sub NoShutdownWithoutConfirmationOrWithBadInput()
         Dim frm = MainForm()
         ClearLog()
         Assert.Single(Answering("No", Sub() frm.RestartWindowsForceToolStripMenuItem.PerformClick()))
@@ -396,11 +396,11 @@ Public Class TsPowerTests
         Assert.Empty(LogLines())
     End Sub
 
-    ' J9: Schedule Restart builds the schtasks /Create command, Delete Scheduled Task the /Delete
+    ' Schedule Restart builds the schtasks /Create command, Delete Scheduled Task the /Delete
     ' one (schtasks is reached by a Windows path here: each call fails and is logged with its
     ' arguments, and the delete reports its failure).
     <Fact>
-    Public Sub J9_ScheduleAndDeleteARestart()
+    Public Sub ScheduleAndDeleteARestart()
         Dim frm = MainForm()
         Dim iLog As Integer = ErrorLogText().Length
         Dim dWhen As Date
@@ -423,10 +423,10 @@ Public Class TsPowerTests
         Assert.Contains("/Delete /F /TN Zaldatia\Scheduled_Restart_Or_ShutDown", ErrorLogText(iLog))
     End Sub
 
-    ' J10: Start TsManager Automatically registers the logon task and the Computer menu turns
+    ' Start TsManager Automatically registers the logon task and the Computer menu turns
     ' green; Remove runs schtasks /Delete (a Windows path here, logged); the menu follows the task.
     <Fact>
-    Public Sub J10_AutoStartTaskAndItsIndicator()
+    Public Sub AutoStartTaskAndItsIndicator()
         Dim frm = MainForm()
         Dim sTaskFile As String = Path.Combine(TasksFolder, "tsmanager_autostart.task")
         Try
@@ -449,10 +449,10 @@ Public Class TsPowerTests
         Assert.True(PumpUntil(Function() frm.ToolStripMenuComputer.BackColor = Drawing.SystemColors.ButtonFace, 3))
     End Sub
 
-    ' J11: Help > Create Desktop Icon writes the shortcut script for TsManager with Ctrl+Alt+F3
+    ' Help > Create Desktop Icon writes the shortcut script for TsManager with Ctrl+Alt+F3
     ' and runs cscript (a Windows path here: that last call fails and is logged).
     <Fact>
-    Public Sub J11_CreateDesktopIcon()
+    Public Sub CreateDesktopIcon()
         Dim frm = MainForm()
         Dim sScript As String = Path.Combine(Path.GetTempPath, "CreateMyIcon.vbs")
         File.Delete(sScript)

@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 ' TsManager's launchers, repair, information and third-party tools, activation and the program's
-' own items (jobs J12-J15 and J27-J48 of tsmanager-jobs.md), each run from the real frmMain.
+' own items, each run from the real frmMain.
 <Collection("TsManager")>
 Public Class TsToolsTests
     Private ReadOnly M As TsManager.frmMain = MainForm()
@@ -82,9 +82,9 @@ Public Class TsToolsTests
     End Function
 #End Region
 
-#Region "C. Launchers"
+#Region "Launchers"
     <Fact>
-    Public Sub J12_MmcSnapIn_SystemFolderAndBareMmcReachTheStandIn()
+    Public Sub MmcSnapIn_SystemFolderAndBareMmcReachTheStandIn()
         ' mmc by its gsSystemFolder path (most items), from the stand-in Windows folder.
         ClearLog()
         M.DeviceManagerToolStripMenuItem.PerformClick()
@@ -95,7 +95,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J13_ControlPanelApplets()
+    Public Sub ControlPanelApplets()
         ClearLog()
         M.ComputerPropertiesToolStripMenuItem.PerformClick()
         M.DesktopIconsToolStripMenuItem.PerformClick()
@@ -110,7 +110,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J14_SettingsPages()
+    Public Sub SettingsPages()
         Dim sErr As String = NewErrors(Sub() M.DisplayScreensToolStripMenuItem.PerformClick())
         Assert.Contains("Routine: OpenASettingPage", sErr)
         Assert.Contains("ms-settings:display", sErr)
@@ -120,7 +120,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J15_BuiltInPrograms()
+    Public Sub BuiltInPrograms()
         ClearLog()
         M.OpenWindowsExplorerToolStripMenuItem.PerformClick()
         M.StepsRecorderToolStripMenuItem.PerformClick()
@@ -131,9 +131,9 @@ Public Class TsToolsTests
     End Sub
 #End Region
 
-#Region "F. Maintenance and repair"
+#Region "Maintenance and repair"
     <Fact>
-    Public Sub J27_SfcAndDismResetBase_RunOnlyAfterYes()
+    Public Sub SfcAndDismResetBase_RunOnlyAfterYes()
         ClearLog()
         M.SystemFileChecksfcToolStripMenuItem.PerformClick()
         Assert.True(WaitForLog("cmd.exe /k sfc /scannow", 5))
@@ -146,7 +146,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J27_ServerMaintenance_ScanShowsTheResultFile()
+    Public Sub ServerMaintenance_ScanShowsTheResultFile()
         Dim sResult As String = TsManager.gsAppPath & "\SfcResult.txt"
         File.WriteAllText(sResult, "Windows Resource Protection did not find any integrity violations.")
         Try
@@ -167,7 +167,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J28_DeleteIconCache_DeletesTheFileAndRestarts()
+    Public Sub DeleteIconCache_DeletesTheFileAndRestarts()
         Dim sFile As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\IconCache.db"
         File.WriteAllText(sFile, "cache")
         Try
@@ -186,14 +186,14 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J28_FixWindowsIcons_ClearsTheIconCache()
+    Public Sub FixWindowsIcons_ClearsTheIconCache()
         ClearLog()
         M.FixWindowsIconxToolStripMenuItem.PerformClick()
         Assert.Contains("ie4uinit.exe -ClearIconCache", LogLines())
     End Sub
 
     <Fact>
-    Public Sub J29_FlushDnsAndMtuForm()
+    Public Sub FlushDnsAndMtuForm()
         ClearLog()
         Assert.Single(Answering("OK", Sub() M.FlushDNSToolStripMenuItem.PerformClick()))
         Assert.Contains("ipconfig /flushdns", LogLines())
@@ -209,7 +209,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J30_Printers_ListFromWmiAndPrinterPortsOffersDownload()
+    Public Sub Printers_ListFromWmiAndPrinterPortsOffersDownload()
         Dim iPrinters As Integer = New System.Management.ManagementObjectSearcher("Select * from Win32_Printer").Get.Count
         Using frm As New TsManager.frmPrinterPorts
             frm.Show()
@@ -220,7 +220,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J31_OutlookTempFolders_ListsEachUsersFolderAndSize()
+    Public Sub OutlookTempFolders_ListsEachUsersFolderAndSize()
         Const sSid As String = "S-1-5-21-1111111111-2222222222-3333333333-1001"
         Dim sProfiles As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList\" & sSid
         Dim sOffice As String = sSid & "\SOFTWARE\Microsoft\Office\16.0\Outlook\Security"
@@ -246,7 +246,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J32_CleanupTools_DeclinedOrFailedDownloadRunsNothing()
+    Public Sub CleanupTools_DeclinedOrFailedDownloadRunsNothing()
         ' CCleaner not installed, declined: nothing is fetched or run.
         Assert.Equal("", NewErrorsAnswering("No", Sub() M.CCleanerToolStripMenuItem.PerformClick()))
         ' ICSweep accepted: the download fails and the handler logs it; the sweep is not started.
@@ -258,9 +258,9 @@ Public Class TsToolsTests
     End Sub
 #End Region
 
-#Region "G. Information"
+#Region "Information"
     <Fact>
-    Public Sub J33_PcInfo_FillsFromThisMachine()
+    Public Sub PcInfo_FillsFromThisMachine()
         Dim iCores As Integer = CpuInfo("processor").Length
         Dim sErr As String = NewErrors(Sub() InDialog(Of TsManager.frmPcInfo)(
             Sub() M.PCInfoToolStripMenuItem.PerformClick(),
@@ -279,7 +279,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J34_OverviewAndSimpleStats_FillAfterOneMoment()
+    Public Sub OverviewAndSimpleStats_FillAfterOneMoment()
         M.OverviewToolStripMenuItem.PerformClick()
         Dim frm As TsManager.frmOverview = Opened(Of TsManager.frmOverview)()
         Try
@@ -304,7 +304,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J35_NetworkInfo_ListsTheCardsAndAsksPowerShell()
+    Public Sub NetworkInfo_ListsTheCardsAndAsksPowerShell()
         ClearLog()
         M.NetworkCardInformationToolStripMenuItem.PerformClick()
         Dim frm As TsManager.frmNetworkInfo = Opened(Of TsManager.frmNetworkInfo)()
@@ -317,7 +317,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J36_ActiveDirectoryUsers_ParsedIntoTheList()
+    Public Sub ActiveDirectoryUsers_ParsedIntoTheList()
         ' A powershell.exe ahead of the stand-ins answers as Get-ADUser does.
         Dim sDir As String = Path.Combine(Path.GetTempPath, "tsc-ad-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(sDir)
@@ -344,7 +344,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J37_CommandList_SearchSelectsEachMatchInTurn()
+    Public Sub CommandList_SearchSelectsEachMatchInTurn()
         InDialog(Of TsManager.frmCommandList)(
             Sub() M.CommandListToolStripMenuItem.PerformClick(),
             Sub(frm)
@@ -359,7 +359,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J18_EncryptedDriveManager_ListsManageBdeStatusOfEachFixedDrive()
+    Public Sub EncryptedDriveManager_ListsManageBdeStatusOfEachFixedDrive()
         ' A scratch system folder whose Manage-bde prints Windows' status of the drive it is given.
         Dim sOldSystem As String = TsManager.gsSystemFolder
         Dim sSystem As String = "/tmp/tsd-bde"
@@ -385,9 +385,9 @@ Public Class TsToolsTests
 
 #End Region
 
-#Region "H. Third-party tools"
+#Region "Third-party tools"
     <Fact>
-    Public Sub J38_RemoteSupport_AnyDeskDownloadAndRemoteDesktop()
+    Public Sub RemoteSupport_AnyDeskDownloadAndRemoteDesktop()
         Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.AnyDeskToolStripMenuItem.PerformClick())
         Assert.Contains("https://sugarcrm.zaldatia.com/zips/Tools/AnyDesk/AnyDesk_Install.exe", sErr)
         ClearLog()
@@ -396,7 +396,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J39_NetworkTools_RunMeDownloadsOrOpensThePage()
+    Public Sub NetworkTools_RunMeDownloadsOrOpensThePage()
         Dim sErr As String = NewErrorsAnswering("Yes", Sub() M.PuttyToolStripMenuItem.PerformClick())
         Assert.Contains("https://sugarcrm.vendor.example/zips/Tools/Putty/putty.install.exe", sErr)
         ' Declined: nothing happens.
@@ -404,7 +404,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J40_DiskTools_RunMyExeDownloadsToTemp()
+    Public Sub DiskTools_RunMyExeDownloadsToTemp()
         Dim lsSeen As New List(Of String)
         Dim sErr As String = NewErrors(Sub() lsSeen = Answering("Yes", Sub() M.WinDirStatToolStripMenuItem.PerformClick()))
         Assert.Single(lsSeen)
@@ -413,7 +413,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J41_WindowsActivation_FormReadsTheKeys()
+    Public Sub WindowsActivation_FormReadsTheKeys()
         ClearLog()
         Dim sErr As String = NewErrors(Sub() M.WindowsActivationToolStripMenuItem.PerformClick())
         Dim frm As TsManager.frmActivation = Opened(Of TsManager.frmActivation)()
@@ -430,7 +430,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J42_OfficeActivation_RunsOsppAndDownloadPagesAreLogged()
+    Public Sub OfficeActivation_RunsOsppAndDownloadPagesAreLogged()
         ClearLog()
         InDialog(Of TsManager.frmOfficeActivation)(Sub() M.LicenseActivationToolStripMenuItem.PerformClick(), Sub(frm) Assert.Equal(0, frm.ListView1.Items.Count))
         Assert.Contains(LogLines(), Function(s) s = "cscript ospp.vbs /dstatus")
@@ -438,7 +438,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J43_DesktopApps_AppPathStartsTheProgramElseTheWebPage()
+    Public Sub DesktopApps_AppPathStartsTheProgramElseTheWebPage()
         ClearLog()
         WithAppPath("7zFM.exe", "notepad", Sub() M.ZipToolStripMenuItem.PerformClick())
         Assert.True(WaitForLog("notepad", 5))
@@ -451,7 +451,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J44_Browsers_ChromeOpensGoogleAndEdgeUriIsLogged()
+    Public Sub Browsers_ChromeOpensGoogleAndEdgeUriIsLogged()
         ClearLog()
         WithAppPath("chrome.exe", "notepad", Sub() M.GoogleChromeToolStripMenuItem.PerformClick())
         Assert.True(WaitForLog("notepad http://www.google.ca", 5))
@@ -464,14 +464,14 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J45_DownloadPages_FailOnlyAtTheBrowser()
+    Public Sub DownloadPages_FailOnlyAtTheBrowser()
         FailsOnlyAtProcessStart(M.MalwarebytesToolStripMenuItem)
     End Sub
 #End Region
 
-#Region "I. The program itself"
+#Region "The program itself"
     <Fact>
-    Public Sub J46_UpdateProgram_AFailedDownloadIsLoggedAndTheMainFormStays()
+    Public Sub UpdateProgram_AFailedDownloadIsLoggedAndTheMainFormStays()
         Dim bClosing As Boolean = False
         Dim oCancel As FormClosingEventHandler = Sub(s, e)
                                                      bClosing = True
@@ -490,7 +490,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J47_GoToSugarCrm2_SwitchesTheDownloadHostAndBlinks()
+    Public Sub GoToSugarCrm2_SwitchesTheDownloadHostAndBlinks()
         Try
             M.GoToSugarCRM2ToolStripMenuItem.PerformClick()
             Assert.Equal("sugarcrm2", TsManager.gsSugarCrmUrl)
@@ -506,7 +506,7 @@ Public Class TsToolsTests
     End Sub
 
     <Fact>
-    Public Sub J48_KeepOnTopAndTs2()
+    Public Sub KeepOnTopAndTs2()
         M.KeepOnTopToolStripMenuItem.PerformClick()
         Assert.True(M.TopMost)
         Assert.Equal(Drawing.Color.LightGreen, M.KeepOnTopToolStripMenuItem.BackColor)
