@@ -56,7 +56,11 @@ Public Module TestEnv
     End Function
 
     Public Sub StopProgram(p As Process)
-        If Not p.HasExited Then p.Kill()
+        Try
+            If Not p.HasExited Then p.Kill()
+        Catch ex As ComponentModel.Win32Exception
+            ' It ended between the check and the kill.
+        End Try
         p.WaitForExit()
     End Sub
 End Module
