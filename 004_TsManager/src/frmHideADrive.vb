@@ -98,7 +98,7 @@ Public Class frmHideADrive
     ''' This is the inverse of DriveLetterFromNumber, so keep both tables in step with the combo box
     ''' list.
     ''' </summary>
-    Private Function NumberFromDriveLetter(ByVal sReturn As String) As Single
+    Private Function NumberFromDriveLetter(ByVal sReturn As String) As Integer
         'http://support.microsoft.com/kb/231289
         Dim sNumber As String = ""
         Try
@@ -139,7 +139,7 @@ Public Class frmHideADrive
         Try
             ' Writing under HKEY_LOCAL_MACHINE needs administrator rights. A failure only lands in
             ' the error log, and no prompt follows.
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", If(cboLetter.Text = "ALL", 67108863, CInt(NumberFromDriveLetter(cboLetter.Text))), Microsoft.Win32.RegistryValueKind.DWord)
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives", NumberFromDriveLetter(cboLetter.Text), Microsoft.Win32.RegistryValueKind.DWord)
             ReadRegistry()
             ' The reboot offer is skipped only when ReadRegistry found no NoDrives value and set
             ' its not-hiding status.
