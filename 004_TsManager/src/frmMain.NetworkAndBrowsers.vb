@@ -32,7 +32,7 @@ Partial Public Class frmMain
 
             SetStatus("Downloading...", Color.Yellow)
 
-            Dim sRemote As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ProcessExplorer/Install%20ProcExp.exe"
+            Dim sRemote As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ProcessExplorer/Install%20ProcExp.exe"
             Dim sLocal As String = Environment.GetEnvironmentVariable("TEMP") & "\ProcExpInstall.exe"
 
             Dim dl As New Downloader_class(sRemote, sLocal, ProgressBar1, lblStatus, True, True, True)
@@ -74,7 +74,7 @@ Partial Public Class frmMain
             Else
                 If MsgBox("Could not find SugarMON." & vbCrLf & "Would you like to download and install it?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                    DownloadMyFile("http://" & gsSugarCrmUrl & ".zaldatia.com/zips/SugarMON/SugarMON.Update.exe",
+                    DownloadMyFile("https://" & gsSugarCrmUrl & ".zaldatia.com/zips/SugarMON/SugarMON.Update.exe",
               Environment.GetEnvironmentVariable("TEMP") & "\SugarMON_install.exe", True, False, False)
                     bInstalled = False
                 End If
@@ -133,7 +133,7 @@ Partial Public Class frmMain
 
                     MouseWait(Me)
 
-                    Dim sRemote As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/PCToSugar/PCToSugar.Install.exe"
+                    Dim sRemote As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/PCToSugar/PCToSugar.Install.exe"
                     Dim sLocal As String = Environment.GetEnvironmentVariable("TEMP") & "\PcToSugar_install.exe"
 
                     Dim dl As New Downloader_class(sRemote, sLocal, ProgressBar1, lblStatus, True, True, False)
@@ -216,7 +216,7 @@ Partial Public Class frmMain
                 Else
                     If MsgBox("Could not find Lexmark_IP_Utility." & vbCrLf & "Would you like to download and install it?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                        DownloadMyFile("http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/Printers/Lexmark_IP_Utility.exe",
+                        DownloadMyFile("https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/Printers/Lexmark_IP_Utility.exe",
                                        Environment.GetEnvironmentVariable("TEMP") & "\Lexmark_IP_Utility.exe", True, True, False)
                         bInstalled = False
                     End If
@@ -269,7 +269,7 @@ Partial Public Class frmMain
             Else
                 Dim iAns As Integer = MsgBox("Could not find ClearAllTempFiles, Do you want to download it?", vbYesNo)
                 If iAns = vbYes Then
-                    Dim sRemote As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ClearAllTempsFiles/ClearAllTempFiles.Install.exe"
+                    Dim sRemote As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ClearAllTempsFiles/ClearAllTempFiles.Install.exe"
                     Dim sLocal As String = Environment.GetEnvironmentVariable("TEMP") & "\ClearAllTempFiles.install.exe"
 
                     Dim dl As New Downloader_class(sRemote, sLocal, ProgressBar1, lblStatus, False, True, False)
@@ -306,7 +306,7 @@ Partial Public Class frmMain
 
             Dim sEXE As String = "c:\Zaldatia\DriveMapper\DriveMapper.exe"
 
-            RunMe("DriveMapper", sEXE, "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/DriveMapper/DriveMapper.sfx.exe", False, True, False, False)
+            RunMe("DriveMapper", sEXE, "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/DriveMapper/DriveMapper.sfx.exe", False, True, False, False)
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DriveMapperToolStripMenuItem_Click", ex.Message, Erl)
@@ -347,7 +347,7 @@ Partial Public Class frmMain
         Handles WinBoxMikrotikToolStripMenuItem.Click
         Try
             Dim sEXE As String = "C:\Zaldatia\Winbox\winbox.exe"
-            RunMe("Winbox", sEXE, "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/WinBox/WinBox.Install.exe", False, True, False, False)
+            RunMe("Winbox", sEXE, "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/WinBox/WinBox.Install.exe", False, True, False, False)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "WinBoxMikrotikToolStripMenuItem_Click", ex.Message, Erl)
         End Try

@@ -73,7 +73,7 @@ Partial Public Class frmMain
     Private Sub PathCopyToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles PathCopyToolStripMenuItem2.Click
         Try
             Dim PCCPath = "C:\Program Files\Path Copy Copy\PathCopyCopySettings.exe"
-            Dim SourceURL As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/Path_Copy/PathCopyCopy.exe"
+            Dim SourceURL As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/Path_Copy/PathCopyCopy.exe"
             RunMe("PathCopy", PCCPath, SourceURL)
         Catch ex As Exception
 
@@ -345,7 +345,7 @@ Partial Public Class frmMain
                 Dim Response = MsgBox(Title, Style)
                 If Response = vbYes Then
                     ' Download the file
-                    Dim SourceURL As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/PartitionWizard/PartitionWizard.sfx.exe"
+                    Dim SourceURL As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/PartitionWizard/PartitionWizard.sfx.exe"
                     Dim DestFile As String = Environment.GetEnvironmentVariable("TEMP") & "\PartitionWizard_install.exe"
                     With New Downloader_class(SourceURL, DestFile, Me.ProgressBar1, Me.lblStatus, False, True, False) : End With
                     bRunAfter = False
@@ -411,7 +411,7 @@ Partial Public Class frmMain
 
     Private Sub MyRoboCopyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MyRoboCopyToolStripMenuItem.Click
         Dim MyApp = "C:\Zaldatia\MyRobocopy\MyRobocopy.exe"
-        Dim SourceURL As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/MyRobocopy/MyRobocopy_Install.exe"
+        Dim SourceURL As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/MyRobocopy/MyRobocopy_Install.exe"
         RunMe("MyRoboCopy", MyApp, SourceURL, True, True)
     End Sub
 
@@ -498,7 +498,7 @@ Partial Public Class frmMain
         Try
             Dim ProgramName As String
             ProgramName = "c:\Zaldatia\ServiceCheck\ServiceCheck.exe"
-            Dim SourceURL As String = "http://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ServiceCheck/ServiceCheck.install.exe"
+            Dim SourceURL As String = "https://" & gsSugarCrmUrl & ".zaldatia.com/zips/Tools/ServiceCheck/ServiceCheck.install.exe"
             RunMe("Service Check", ProgramName, SourceURL)
 
         Catch ex As Exception

@@ -214,7 +214,7 @@ Partial Public Class frmMain
         Try
 
             Dim sPath2Exe As String = "C:\Zaldatia\Snapshot\Snapshot64.exe"
-            RunMe("Snapshot64", sPath2Exe, "http://www.drivesnapshot.de/download/snapshot64.exe", True, True, False, False)
+            RunMe("Snapshot64", sPath2Exe, "https://www.drivesnapshot.de/download/snapshot64.exe", True, True, False, False)
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "SnapshotLoaderToolStripMenuItem_Click_1", ex.Message, Erl())
