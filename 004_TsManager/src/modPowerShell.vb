@@ -166,7 +166,9 @@ Module modPowerShell
             ' not found, so the return value does not show whether the right was granted.
             sMyText = sScript
             MakeMyTempFolder()
-            Dim sFile As String = "c:\zaldatia\temp" & "\" & "AllowLAS.ps1"
+            ' The script goes to this user's own temp folder, which no other user can write, so it
+            ' can't be swapped before the elevated run.
+            Dim sFile As String = gsTempFolder & "\" & "AllowLAS.ps1"
             If WriteTextToFile(sScript, sFile) = True Then
                 Dim sCmd, sPath As String
 
@@ -192,8 +194,7 @@ Module modPowerShell
 
     Private Sub MakeMyTempFolder()
         Try
-            ' This does nothing if the folder already exists. Errors are ignored here, and the
-            ' file write that follows logs the failure instead.
+            ' This does nothing if the folder already exists. Errors are ignored here.
             Directory.CreateDirectory("c:\zaldatia\temp")
         Catch ex As Exception
 
