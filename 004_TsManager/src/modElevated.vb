@@ -28,8 +28,9 @@ Module modElevated
                 Dim newId As New WindowsIdentity(TokenHandle)
                 Dim impersonatedUser As WindowsImpersonationContext = newId.Impersonate()
                 Using impersonatedUser
-                    'now make mu call
-                    RunMyProcess(sCommandToRun, "", False, "", True)
+                    ' The impersonation covers this thread only: a new process would take this
+                    ' process's own token, so it is started with the other user's credentials.
+                    Process.Start(sCommandToRun, sUserName, New Net.NetworkCredential("", sPassword).SecurePassword, sDomainOrPcName)
                     bRetVal = True
 
                 End Using
