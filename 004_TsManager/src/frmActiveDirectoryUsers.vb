@@ -47,9 +47,11 @@ Public Class frmActiveDirectoryUsers
                         ' column headings.
                         If sLine.Trim = "" Or sLine.Contains("----") Or sLine.Contains("SamAccountName") Then
                         Else
-                            ' A line without a "\" throws at index 1. The Catch logs it, and the
-                            ' rest of the list is not loaded.
+                            ' A full name that fills its column leaves a single space, and no "\",
+                            ' before the account name, which holds no space: the line splits at
+                            ' its last space.
                             Dim sResultsItem() As String = sLine.Split("\")
+                            If sResultsItem.Length = 1 Then sResultsItem = {sLine.Substring(0, sLine.LastIndexOf(" ")), sLine.Substring(sLine.LastIndexOf(" ") + 1)}
                             Dim itemX As New ListViewItem
                             itemX.Text = sResultsItem(0)
                             itemX.SubItems.Add(sResultsItem(1))
@@ -107,7 +109,8 @@ Public Class frmActiveDirectoryUsers
     End Function
 
     Private Sub CopyToolStripButton_Click(sender As Object, e As EventArgs) Handles CopyToolStripButton.Click
-        If BuildListOfUsersInTextFormat() = True Then
+        ' The clipboard takes no empty text, so an empty list copies nothing.
+        If BuildListOfUsersInTextFormat() = True AndAlso msList <> "" Then
             My.Computer.Clipboard.SetText(msList)
             MsgBox("List copied to Clipboard")
         End If
