@@ -42,7 +42,8 @@ Public Class frmMTU
             My.Application.DoEvents()
 
         Catch ex As Exception
-
+            ' A send that fails (no name resolution, no network) gets its status line too.
+            txtStatus.Text = txtSize.Text & " - " & ex.Message & vbNewLine & txtStatus.Text
         End Try
 
         Return bRetValue
@@ -94,9 +95,11 @@ Public Class frmMTU
 
         ' Steps back down by 1 until a ping succeeds, leaving txtSize at the largest size that got
         ' through.
+        Dim bThrough As Boolean = False
         For i As Integer = MakeZeroIfNull(txtSize.Text, "") To MakeZeroIfNull(txtSize.Text, "") - 10 Step -1
             txtSize.Text = i
             If PingMyAddress() = True Then
+                bThrough = True
                 Exit For
             Else
                 Continue For
@@ -104,8 +107,8 @@ Public Class frmMTU
         Next
 
         ' The payload size plus 28 bytes (20 for the IPv4 header, 8 for the ICMP header) gives the
-        ' MTU, so a 1472-byte payload suggests an MTU of 1500.
-        txtOptomized.Text = MakeZeroIfNull(txtSize.Text, "") + 28
+        ' MTU, so a 1472-byte payload suggests an MTU of 1500. With no size through, none is shown.
+        txtOptomized.Text = If(bThrough, CStr(MakeZeroIfNull(txtSize.Text, "") + 28), "")
 
     End Sub
 
@@ -119,7 +122,8 @@ Public Class frmMTU
                 Dim li As ListViewItem = New ListViewItem()
 
                 Dim properties As IPInterfaceProperties = networkAdaptor.GetIPProperties
-                If properties.GetIPv4Properties Is Nothing Then Continue For
+                ' An interface without IPv4 (an IPv6 tunnel) throws on Windows when asked for it.
+                If Not networkAdaptor.Supports(NetworkInterfaceComponent.IPv4) OrElse properties.GetIPv4Properties Is Nothing Then Continue For
                 ' Subitem order must match the MTU, Name and IP columns, because other handlers
                 ' read the name from SubItems(1).
                 li.Text = properties.GetIPv4Properties.Mtu.ToString
