@@ -444,17 +444,17 @@ Partial Public Class frmMain
             ' clear the selection in ListView1.
             Call LoadList(ListView2)
 
-            ' A different row count means sessions came or went; ListView1 is rebuilt instead of
-            ' patched, which also clears its selection.
-            If ListView2.Items.Count <> ListView1.Items.Count Then
+            ' A different row count, or a session id that ListView1 lacks, means sessions came or
+            ' went; ListView1 is rebuilt instead of patched, which also clears its selection.
+            If ListView2.Items.Count <> ListView1.Items.Count OrElse
+                ListView2.Items.Cast(Of ListViewItem).Any(Function(o2) Not ListView1.Items.Cast(Of ListViewItem).Any(Function(o1) o1.Text = o2.Text)) Then
                 Call LoadList(ListView1)
                 Exit Sub
             End If
 
             For Each myItem2 As ListViewItem In ListView2.Items
                 For Each myItem1 As ListViewItem In ListView1.Items
-                    ' Rows are matched on the hidden session id, so a session that ended while
-                    ' another began at the same count leaves the old row's values untouched.
+                    ' Rows are matched on the hidden session id.
                     If myItem1.Text = myItem2.Text Then
                         ' The bound depends on whether the memory sub-item exists: SetList always
                         ' makes 18 columns, so indexes run 0 to 17 with memory shown and 0 to 16
