@@ -365,14 +365,14 @@ Public Class frmWindowsUpdates
             sReturnResult = msPowerShellResult
             sReturnErrors = msPowerShellError
             'if only results contains text and errors is null, a success occured
-            'if only results is null , a successful run of the service occured
+            'if only results is null , a failure occured: the errors are the only output
             'if only errors is null, a successful run of the service occured
             'if both results and errors have text, a failure occured
             If sReturnResult = "" And sReturnErrors = "" Then
                 bRet = True
             Else
                 If sReturnResult = "" Then
-                    bRet = True
+                    bRet = False
                 Else
                     If sReturnErrors <> "" Then
                         bRet = False
