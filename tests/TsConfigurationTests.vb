@@ -304,6 +304,7 @@ Public Class TsConfigurationTests
         Dim frm As TsManager.frmWindowsUpdates = TsManager.My.MyProject.Forms.frmWindowsUpdates
         Dim sScript As String = TsManager.gsAppPath & "\UShort.vbs"
         Dim sLog As String = TsManager.gsAppPath & "\WinUpdateLog.txt"
+        Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
         Try
             ' VB script route: the script is written, run with cscript, then wuauclt.
             ClearLog()
@@ -321,7 +322,15 @@ Public Class TsConfigurationTests
                           "powershell.exe Get-WindowsUpdate -AcceptAll -Install -AutoReboot"}, LogLines())
             Assert.Equal(4, Registry.GetValue(msWuauserv, "StandInStatus", Nothing))
             Assert.Contains("Get-WindowsUpdate Passed:", File.ReadAllText(sLog))
+            ' A step that writes only errors has failed, and its errors are shown.
+            WriteScript("/tmp/tsc-wu/powershell.exe", "echo 'Access denied' >&2")
+            Environment.SetEnvironmentVariable("PATH", "/tmp/tsc-wu:" & sPath)
+            frm.chkWindowsUpdate.Checked = False
+            frm.cmdWinUpdateViaPowerShell.PerformClick()
+            Assert.Contains("Set-ExecutionPolicy Failed: " & vbNewLine & "Access denied", frm.txtPowerShellUpdateResults.Text)
         Finally
+            Environment.SetEnvironmentVariable("PATH", sPath)
+            If Directory.Exists("/tmp/tsc-wu") Then Directory.Delete("/tmp/tsc-wu", True)
             frm.Close()
             TsManager.My.MyProject.Forms.frmWindowsUpdates = Nothing
             File.Delete(sScript)

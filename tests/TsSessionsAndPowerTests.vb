@@ -49,10 +49,10 @@ Public Class TsSessionsTests
         End Try
     End Sub
 
-    ' The refresh timer patches rows in place while the count stays (the selection
-    ' stays), and rebuilds the list when the count changes.
+    ' The refresh timer patches rows in place while the sessions stay (the selection
+    ' stays), and rebuilds the list when the count or a session changes.
     <Fact>
-    Public Sub AutoRefreshPatchesSameCountAndRebuildsOnNewCount()
+    Public Sub AutoRefreshPatchesSameSessionsAndRebuildsOnNewOnes()
         Dim frm = MainForm()
         Try
             frm.cboRefreshRate.SelectedIndex = 0
@@ -66,6 +66,11 @@ Public Class TsSessionsTests
             Assert.True(PumpUntil(Function() frm.ListView1.Items.Count = 3, 4))
             Assert.Equal("List Count: 3", frm.lblListCount.Text)
             Assert.Empty(frm.ListView1.SelectedItems)
+
+            ' carol's session ends as dave's begins: the same count, yet the list is rebuilt.
+            WriteSessions(Session(2, "alice", "Disconnected"), Session(3, "bob", "Disconnected"), Session(6, "dave", "Active"))
+            Assert.True(PumpUntil(Function() frm.ListView1.Items.Cast(Of ListViewItem).Any(Function(i) i.SubItems(1).Text = "DAVE"), 4))
+            Assert.DoesNotContain("CAROL", frm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
         Finally
             frm.cboRefreshRate.SelectedIndex = 1
             RestoreSessions()

@@ -1,3 +1,4 @@
+Imports System.Text.RegularExpressions
 Imports Microsoft.Win32
 
 ' TsManager's launchers, repair, information and third-party tools, activation and the program's
@@ -201,8 +202,15 @@ Public Class TsToolsTests
         Dim frm As TsManager.frmMTU = Opened(Of TsManager.frmMTU)()
         Try
             Assert.NotNull(frm)
-            Assert.Equal(Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces.Select(Function(n) n.Name).OrderBy(Function(s) s),
+            ' A card without IPv4 has no IPv4 MTU and is left out.
+            Assert.Equal(Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces.Where(Function(n) n.Supports(Net.NetworkInformation.NetworkInterfaceComponent.IPv4)).Select(Function(n) n.Name).OrderBy(Function(s) s),
                          frm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).OrderBy(Function(s) s))
+            ' No name resolves here, so each ping fails with an error: each says so, and no MTU is offered.
+            frm.txtInitial.Text = "1472"
+            frm.txtTo.Text = "1462"
+            frm.cmdScan.PerformClick()
+            Assert.Equal(14, frm.txtStatus.Lines.Count(Function(s) s.StartsWith("14")))
+            Assert.Equal("", frm.txtOptomized.Text)
         Finally
             frm?.Close()
         End Try
@@ -323,7 +331,7 @@ Public Class TsToolsTests
         Directory.CreateDirectory(sDir)
         File.WriteAllText(Path.Combine(sDir, "powershell.exe"),
             "#!/bin/bash" & vbLf & "printf '%s\n' ""powershell.exe $*"" >> ""$WINDOWS_COMMANDS_LOG""" & vbLf &
-            "printf '\r\nname          SamAccountName\r\n----          --------------\r\nAlice Smith   asmith\r\nBob Jones     bjones\r\n\r\n'" & vbLf)
+            "printf '\r\nname           SamAccountName\r\n----           --------------\r\nAlice Smith    asmith\r\nCarol Ann Long clong\r\nBob Jones      bjones\r\n\r\n'" & vbLf)
         Process.Start("chmod", "+x """ & Path.Combine(sDir, "powershell.exe") & """").WaitForExit()
         Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", sDir & ":" & sPath)
@@ -333,14 +341,18 @@ Public Class TsToolsTests
                 Sub() M.ListActiveUsersToolStripMenuItem.PerformClick(),
                 Sub(frm)
                     Dim lsRows = frm.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & i.SubItems(1).Text.Trim).ToList
-                    Assert.Equal({"Alice Smith|asmith", "Bob Jones|bjones"}, lsRows)
-                    Assert.Equal("2", frm.lblListCount.Text)
+                    ' A full name that fills its column is followed by a single space.
+                    Assert.Equal({"Alice Smith|asmith", "Bob Jones|bjones", "Carol Ann Long|clong"}, lsRows)
+                    Assert.Equal("3", frm.lblListCount.Text)
                 End Sub)
             Assert.Contains("powershell.exe Get-ADUser -Filter * -Properties * | Select-Object name, SamAccountName", LogLines())
         Finally
             Environment.SetEnvironmentVariable("PATH", sPath)
             Directory.Delete(sDir, True)
         End Try
+        ' The stand-in powershell.exe prints no user: Copy of the empty list copies nothing and fails in nothing.
+        Assert.Empty(InDialog(Of TsManager.frmActiveDirectoryUsers)(Sub() M.ListActiveUsersToolStripMenuItem.PerformClick(),
+                                                                   Sub(frm) frm.CopyToolStripButton.PerformClick()))
     End Sub
 
     <Fact>
@@ -393,6 +405,19 @@ Public Class TsToolsTests
         ClearLog()
         M.RemoteDesktopConnectionToolStripMenuItem.PerformClick()
         Assert.True(WaitForLog("mstsc", 5))
+    End Sub
+
+    ' Each installer that the program fetches from its server and runs comes over https.
+    <Fact>
+    Public Sub Downloads_FetchEachInstallerOverHttps()
+        For Each oCase In {(M.DownloadLatestProcessExplorerToolStripMenuItem, "ProcessExplorer/Install%20ProcExp.exe"), (M.PcToSugarToolStripMenuItem, "PCToSugar/PCToSugar.Install.exe"),
+                           (M.PathCopyToolStripMenuItem2, "Tools/Path_Copy/PathCopyCopy.exe"), (M.PartitionWizardToolStripMenuItem, "PartitionWizard/PartitionWizard.sfx.exe"),
+                           (M.ClearAllTempFilesToolStripMenuItem, "ClearAllTempFiles.Install.exe"),
+                           (M.DriveMapperToolStripMenuItem, "DriveMapper/DriveMapper.sfx.exe"), (M.WinBoxMikrotikToolStripMenuItem, "WinBox/WinBox.Install.exe"),
+                           (M.MyRoboCopyToolStripMenuItem, "MyRobocopy/MyRobocopy_Install.exe"), (M.ServiceCheckToolStripMenuItem, "ServiceCheck/ServiceCheck.install.exe")}
+            Dim sErr As String = NewErrorsAnswering("Yes", Sub() oCase.Item1.PerformClick())
+            Assert.Matches("https://sugarcrm\.zaldatia\.com/zips/[^ ]*" & Regex.Escape(oCase.Item2), sErr)
+        Next
     End Sub
 
     <Fact>
